@@ -1,0 +1,108 @@
+Public Class loginForm
+    Private projectForm As String = " - Login"
+
+
+    ''MES URL
+    Private apiLoginURL As String = "auths/token"
+    Private idAPI As String = "userid"
+    Private pwAPI As String = "password"
+
+    '관리자
+    Private managerID As String = "<MANAGER_ID>"
+    Private managerPW As String = "<MANAGER_PASSWORD>"
+
+    Public loginMode As Boolean
+
+    Public runSwitch As Boolean
+    Public loginUse As Boolean = False
+
+    Private Sub loginForm_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Me.Text = mainForm.projectName + mainForm.projectVer + projectForm
+
+        If loginMode = True Then
+            mesLoginForm()
+        Else
+            adminLoginForm()
+        End If
+        runSwitch = False
+
+        txbUserid.Focus()
+    End Sub
+    Private Sub mesLoginForm()
+        lbUserid.Text = "MES ID :"
+        lbUserpw.Text = "MES PW :"
+
+    End Sub
+
+    Private Sub adminLoginForm()
+        lbUserid.Text = "Manager ID :"
+        lbUserpw.Text = "Manager PW :"
+    End Sub
+
+
+    Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
+        Dim sLoginID As String
+
+        If txbUserid.Text.Replace(" ", "") = "" Then
+            MsgBox("아이디를 입력하여 주십시오.", 48)
+            txbUserid.Focus()
+            Exit Sub
+
+        ElseIf txbUserpw.Text.Replace(" ", "") = "" Then
+            MsgBox("비밀번호를 입력하여 주십시오.", 48)
+            txbUserpw.Focus()
+            Exit Sub
+        Else
+            useUserID = txbUserid.Text
+            Dim uPW As String = txbUserpw.Text
+
+            If loginMode = True Then
+                Dim jsonData As String = New Newtonsoft.Json.Linq.JObject(New Newtonsoft.Json.Linq.JProperty(idAPI, useUserID), New Newtonsoft.Json.Linq.JProperty(pwAPI, uPW)).ToString(Newtonsoft.Json.Formatting.None)
+                sLoginID = apiRequest_Post(jsonData, apiLoginURL)
+                If sLoginID = "-1" Then
+                    MsgBox("아이디 혹은 비밀번호를 잘못 입력하였습니다.", 48)
+                    txbUserid.Focus()
+                    Exit Sub
+                Else
+                    Dim myJObject As Newtonsoft.Json.Linq.JObject
+                    myJObject = Newtonsoft.Json.Linq.JObject.Parse(sLoginID)
+                    If myJObject.SelectToken("code").ToString = "SUCCESS" Then
+                        sLoginID = myJObject.SelectToken("data").ToString
+                        myJObject = Newtonsoft.Json.Linq.JObject.Parse(sLoginID)
+                        userAccess = myJObject.SelectToken("accessToken").ToString
+                        mainForm.ckbAPIuse.Checked = True
+                        mainForm.lbMESid.Text = useUserID
+                        mainForm.btnLoginTest.Text = "로그아웃"
+                        loginUse = True
+                        Me.DialogResult = DialogResult.OK
+                        Me.Close()
+                    Else
+                        MsgBox("로그인에 실패하였습니다. 입력된 정보를 확인하여 주십시오.", 16)
+                        txbUserid.Focus()
+                        Exit Sub
+                    End If
+                End If
+            Else
+                If useUserID = managerID And uPW = managerPW Then
+                    runSwitch = True
+                Else
+                    MsgBox("아이디 혹은 비밀번호를 잘못 입력하였습니다.", 48)
+                    txbUserid.Focus()
+                    Exit Sub
+                End If
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub Cancel_Click(sender As Object, e As EventArgs) Handles Cancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub txbUserid_KeyDown(sender As Object, e As KeyEventArgs) Handles txbUserpw.KeyDown, txbUserid.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            OK_Click(sender, New System.EventArgs)
+        End If
+    End Sub
+End Class
