@@ -3,7 +3,7 @@ Imports System.Diagnostics.Eventing
 Partial Public Class countForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub countForm_Load(sender As Object, e As EventArgs)
+    Private Sub countForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The title joins name and version with no separator, then adds "-" and formName. For
         ' example, "Pack", "1.2" and "Count" give "Pack1.2-Count".
         Me.Text = mainForm.projectName & mainForm.projectVer & "-" & formName

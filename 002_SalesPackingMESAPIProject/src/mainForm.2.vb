@@ -12,13 +12,13 @@ Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
     '프로그램 정보
-    Private projectName As String = "WELNODEX SalesPacking MES Program Ver."     '프로그램 제목
-    Private projectVer As String = "1.2.1"     '프로그램 버전
+    Friend projectName As String = "WELNODEX SalesPacking MES Program Ver."     '프로그램 제목
+    Friend projectVer As String = "1.2.1"     '프로그램 버전
 
     Private apiItemOutURL As String = "item-outflows/page"
 
     '====================================================================
-    Private codeState(1) As String    '포장 ERP코드 및 자체 MES 구분
+    Friend codeState(1) As String    '포장 ERP코드 및 자체 MES 구분
 
     Private itemCommand(2) As String  '아이템 관리변수    
     Private apiCommand(17) As String  '연결 API호출 명령어
@@ -46,14 +46,14 @@ Partial Public Class mainForm
 
     Private prodInfoWidth(2) As Short   '품목 데이터 텍스트박스 너비 분할 설정
     Private prodInfoRow(2) As Short     '품목 데이터 텍스트박스 높이 분할 설정
-    Private weightOkNg As Boolean = False    '무게 OK/NG 저장
+    Friend weightOkNg As Boolean = False    '무게 OK/NG 저장
 
     Private modeSwitch As Boolean = True '모드 설정
 
     ''' <summary>
     ''' This is a number of timer ticks, not milliseconds.
     ''' </summary>
-    Private InputCntVal As Integer = 15  'ms단위 timer 세팅
+    Friend InputCntVal As Integer = 15  'ms단위 timer 세팅
 
     Private countReset As Boolean = False    '수량제한 초기화 여부
     Private autoCountReady As Boolean = True    '작업 수량 입력 설정
@@ -66,7 +66,7 @@ Partial Public Class mainForm
     '-------------------------------------------------------------------------------------
     Private setCodeUse As Boolean = False   '고정바코드 사용
 
-    Private weightStart As Boolean = False
+    Friend weightStart As Boolean = False
     Private RequestCount As Integer = 0
     Private WorkCount As Integer = 0
     Private LeftOverCount As Integer = 0

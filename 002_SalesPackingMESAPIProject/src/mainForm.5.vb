@@ -119,9 +119,9 @@ Partial Public Class mainForm
     Private Function runShotFunc(ByVal num As Short, ByVal runcount As Integer) As Integer
         If runcount = 0 Then
             ReDim scanCode(runcount)
-            setInfo(11) = ScanArray(num, 1)
+            setInfo(11) = ScanArray(1, num)
         Else
-            If setInfo(11) <> ScanArray(num, 1) Then
+            If setInfo(11) <> ScanArray(1, num) Then
                 errorOut("정보오류")
                 errorGen("등록되어 있는 ProdCode가 서로 맞지 않습니다.")
                 Return -1
@@ -129,7 +129,7 @@ Partial Public Class mainForm
                 ReDim Preserve scanCode(runcount)
             End If
         End If
-        scanCode(runcount) = ScanArray(num, 0)
+        scanCode(runcount) = ScanArray(0, num)
         Return runcount + 1
     End Function
 

@@ -9,14 +9,6 @@ Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Doubles backslashes and single quotes so a value can sit inside '...' in a MySQL statement
-    ''' without ending the literal.
-    ''' </summary>
-    Private Function sqlText(ByVal value As String) As String
-        Return Replace(Replace(value, "\", "\\"), "'", "''")
-    End Function
-
-    ''' <summary>
     ''' Set_Cnt is the sum of product slots 1 and 2. Slot 0 is not written, and gift slots 0 to 101
     ''' map to their columns in order. All numbers are sent as quoted strings.
     ''' </summary>

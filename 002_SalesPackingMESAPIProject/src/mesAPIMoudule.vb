@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.IO
 
 Module mesAPIMoudule
-    Private apiURL As String = "http://203.0.113.10:3030/"
+    Private apiURL As String = System.Configuration.ConfigurationManager.AppSettings("MesApiUrl")
     Public userAccess As String
     Public useUserID As String
 

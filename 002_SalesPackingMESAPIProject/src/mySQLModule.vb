@@ -1,6 +1,6 @@
 Module mySQLModule
 
-    Const LocalHostIP As String = "192.168.0.250"
+    ReadOnly LocalHostIP As String = System.Configuration.ConfigurationManager.AppSettings("MySqlServer")
     Const UserName As String = "root"
     Const UserPasswrod As String = "YOUR_PASSWORD"
     Dim DataBaseName As String = "OrderTestDB"
@@ -89,7 +89,7 @@ Module mySQLModule
     ''' Returns the number of values stored, which is rows × fields, not the row count. It returns 0
     ''' on error or when there are no rows. With no rows, sqlDataQuery keeps its previous contents.
     ''' </summary>
-    Public Function DBQueryReader(cmdStr As String) As Integer
+    Public Function DBQueryReader(cmdStr As String, ParamArray values() As Object) As Integer
 
         Try
             Dim datacount As ULong
@@ -102,6 +102,11 @@ Module mySQLModule
             Database_Use()
             sqlCmd.CommandText = cmdStr
             sqlCmd.Connection = sqlCon
+            ' Values are passed as the parameters @p0, @p1, ... of cmdStr.
+            sqlCmd.Parameters.Clear()
+            For p As Integer = 0 To values.Length - 1
+                sqlCmd.Parameters.AddWithValue("@p" & p, values(p))
+            Next
             sqlData = sqlCmd.ExecuteReader()
 
             fieldsCnt = sqlData.FieldCount

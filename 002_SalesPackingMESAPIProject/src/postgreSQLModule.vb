@@ -1,7 +1,7 @@
 Imports Npgsql
 Module postgreSQLModule
 
-    Private pgSqlCon As New NpgsqlConnection("Host=mes-db.example;Username=mesuser@mes-db;Password=YOUR_PASSWORD;Database=mes-db")
+    Private pgSqlCon As New NpgsqlConnection("Host=" & System.Configuration.ConfigurationManager.AppSettings("PostgreSqlHost") & ";Username=mesuser@mes-db;Password=YOUR_PASSWORD;Database=mes-db")
     Dim sqlCmd As New NpgsqlCommand
     Dim sqlData As NpgsqlDataReader
 

@@ -2,7 +2,10 @@ Module scaleMoudule
 
     Public rxMessage As String
     Public pasingdata As String
-    Public Declare Function GetTickCount Lib "kernel32" () As Int32
+    ' The same milliseconds-since-start figure as kernel32's GetTickCount.
+    Public Function GetTickCount() As Int32
+        Return Environment.TickCount
+    End Function
 
     Public Const RetryCnt = 3
 

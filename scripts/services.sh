@@ -1,0 +1,37 @@
+# Starts what the packing program talks to, all on 127.0.0.1: MariaDB (packing database), PostgreSQL
+# (MES database), CUPS with two label-printer queues, the scale stand-in on a virtual serial cable and
+# the MES API stand-in. Sourced by start.sh and .ci/run; each start_* skips what already runs.
+ROOT=${ROOT:-$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)}
+RUN_DIR=${RUN_DIR:-$ROOT/.run}
+APP=$ROOT/002_SalesPackingMESAPIProject
+DB_PASSWORD=YOUR_PASSWORD   # the password the program's connection strings name
+mkdir -p "$RUN_DIR"
+
+wait_for() { for _ in $(seq 1 60); do eval "$1" >/dev/null 2>&1 && return 0; sleep 0.5; done; echo "timed out: $1" >&2; return 1; }
+
+start_mariadb() {
+  local dir=$RUN_DIR/mariadb
+  if ! mariadb-admin --socket="$dir/sock" -uroot -p"$DB_PASSWORD" ping >/dev/null 2>&1; then
+    [ -d "$dir/mysql" ] || mariadb-install-db --no-defaults --user=root --datadir="$dir" >"$RUN_DIR/mariadb-install.log" 2>&1
+    mariadbd --no-defaults --user=root --datadir="$dir" --bind-address=127.0.0.1 --port=3306 --socket="$dir/sock" \
+      --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci >"$RUN_DIR/mariadb.log" 2>&1 &
+    wait_for "mariadb-admin --socket='$dir/sock' ping"
+    mariadb --socket="$dir/sock" -uroot -e "ALTER USER 'root'@'localhost' IDENTIFIED VIA mysql_native_password USING PASSWORD('$DB_PASSWORD')" 2>/dev/null || true
+  fi
+  mariadb --socket="$dir/sock" -uroot -p"$DB_PASSWORD" < "$APP/src/Database/packing_schema.sql"
+}
+
+start_postgres() {
+  local dir=$RUN_DIR/postgres bin=/usr/lib/postgresql/15/bin
+  if ! su postgres -c "$bin/pg_isready -h 127.0.0.1 -p 5432" >/dev/null 2>&1; then
+    mkdir -p "$dir" && chown postgres "$dir" && chmod 700 "$dir"
+    [ -f "$dir/PG_VERSION" ] || su postgres -c "$bin/initdb -D '$dir' -U postgres --auth-host=scram-sha-256 -E UTF8 --locale=C.UTF-8" >"$RUN_DIR/initdb.log"
+    su postgres -c "$bin/pg_ctl -D '$dir' -l '$dir/log' -w -o \"-c listen_addresses=127.0.0.1 -p 5432 -k '$dir'\" start" >/dev/null
+  fi
+  local psql="su postgres -c"
+  $psql "psql -h '$dir' -qtAc \"SELECT 1 FROM pg_roles WHERE rolname='mesuser@mes-db'\"" | grep -q 1 ||
+    $psql "psql -h '$dir' -qc \"CREATE ROLE \\\"mesuser@mes-db\\\" LOGIN PASSWORD '$DB_PASSWORD'\""
+  $psql "psql -h '$dir' -qtAc \"SELECT 1 FROM pg_database WHERE datname='mes-db'\"" | grep -q 1 ||
+    $psql "psql -h '$dir' -qc 'CREATE DATABASE \"mes-db\" OWNER \"mesuser@mes-db\"'"
+  PGPASSWORD=$DB_PASSWORD psql -h 127.0.0.1 -U 'mesuser@mes-db' -d mes-db -q -v ON_ERROR_STOP=1 -f "$ROOT/stubs/MesApi/mes_schema.sql"
+}
