@@ -35,3 +35,21 @@ start_postgres() {
     $psql "psql -h '$dir' -qc 'CREATE DATABASE \"mes-db\" OWNER \"mesuser@mes-db\"'"
   PGPASSWORD=$DB_PASSWORD psql -h 127.0.0.1 -U 'mesuser@mes-db' -d mes-db -q -v ON_ERROR_STOP=1 -f "$ROOT/stubs/MesApi/mes_schema.sql"
 }
+
+# Label printers: two queues whose names the program accepts (Brother, ZDesigner) and one it refuses,
+# each appending what it receives to $RUN_DIR/labels/<queue>.out.
+start_cups() {
+  install -m 700 "$ROOT/scripts/labelfile" /usr/lib/cups/backend/labelfile
+  pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
+  wait_for "lpstat -r | grep -q 'is running'"
+  mkdir -p "$RUN_DIR/labels"
+  for queue in ZDesigner_ZD421 Brother_QL-800 Office_Laser; do
+    lpadmin -p "$queue" -E -v "labelfile:$RUN_DIR/labels/$queue.out" 2>/dev/null
+  done
+}
+
+start_all() {
+  start_mariadb
+  start_postgres
+  start_cups
+}
