@@ -33,7 +33,7 @@ start_postgres() {
     $psql "psql -h '$dir' -qc \"CREATE ROLE \\\"mesuser@mes-db\\\" LOGIN PASSWORD '$DB_PASSWORD'\""
   $psql "psql -h '$dir' -qtAc \"SELECT 1 FROM pg_database WHERE datname='mes-db'\"" | grep -q 1 ||
     $psql "psql -h '$dir' -qc 'CREATE DATABASE \"mes-db\" OWNER \"mesuser@mes-db\"'"
-  PGPASSWORD=$DB_PASSWORD psql -h 127.0.0.1 -U 'mesuser@mes-db' -d mes-db -q -v ON_ERROR_STOP=1 -f "$ROOT/stubs/MesApi/mes_schema.sql"
+  PGPASSWORD=$DB_PASSWORD PGOPTIONS='--client-min-messages=warning' psql -h 127.0.0.1 -U 'mesuser@mes-db' -d mes-db -q -v ON_ERROR_STOP=1 -f "$ROOT/stubs/MesApi/mes_schema.sql"
 }
 
 # Label printers: two queues whose names the program accepts (Brother, ZDesigner) and one it refuses,
