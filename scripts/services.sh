@@ -48,8 +48,17 @@ start_cups() {
   done
 }
 
+# MES API stand-in on the address the program's App.config names.
+start_mes() {
+  curl -s -o /dev/null http://127.0.0.1:3030/ && return 0
+  dotnet build "$ROOT/stubs/MesApi" -nologo -v q -clp:ErrorsOnly >/dev/null
+  mono "$ROOT/stubs/MesApi/bin/Debug/net48/MesApi.exe" http://127.0.0.1:3030/ >"$RUN_DIR/mes-api.log" 2>&1 &
+  wait_for "curl -s -o /dev/null http://127.0.0.1:3030/"
+}
+
 start_all() {
   start_mariadb
   start_postgres
   start_cups
+  start_mes
 }

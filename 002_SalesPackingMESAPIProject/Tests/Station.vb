@@ -154,13 +154,18 @@ Public Module Station
                 form.DialogResult = MsgBoxAnswer
                 MsgBoxAnswer = DialogResult.OK
             ElseIf Not answering AndAlso Now > lastAnswer.AddMilliseconds(1500) AndAlso answers.ContainsKey(form.GetType()) AndAlso answers(form.GetType()).Count > 0 Then
+                ' Answered from the message queue, not inside this tick, so that a dialog the answer
+                ' opens in turn is answered too.
+                Dim answer As Action(Of Form) = answers(form.GetType()).Dequeue()
                 answering = True
-                Try
-                    answers(form.GetType()).Dequeue()(form)
-                Finally
-                    answering = False
-                    lastAnswer = Now
-                End Try
+                form.BeginInvoke(Sub()
+                                     Try
+                                         answer(form)
+                                     Finally
+                                         answering = False
+                                         lastAnswer = Now
+                                     End Try
+                                 End Sub)
             End If
         Next
     End Sub
