@@ -1,4 +1,4 @@
-' Packing from the packing-event list (J10) and the mode-2 count limit (J12).
+' Packing from the packing-event list (J10), the mode-2 count limit (J12) and the mode-2 QR flow (J11).
 Public Class PackingListTests
     Inherits StationTest
 
@@ -35,5 +35,27 @@ Public Class PackingListTests
         Scan("110000000032")
         Assert.That(LastShown, [Is].EqualTo("포장을 완료하였습니다. 다음 포장을 선택하여 주십시오."))
         Assert.That(IO.File.ReadAllText(IO.Path.Combine(BaseDir, "Config", "CountBackUp.ini")), [Is].EqualTo("0"))
+    End Sub
+
+    <Test>
+    Public Sub NewFlowPacksTheBoxesOfASetSlipOneAfterAnother()
+        AddFaceCartridges("110000000031", "110000000032")
+        AddGel()
+        Db.Exec("INSERT INTO telranorTesterDB.telranorPKCodeTbl (PKCode, ProdCode, ProdCount) VALUES ('PK-SPRING', @p0, 1), ('PK-SPRING', @p1, 1)", FaceCartridge, Gel)
+        Mes.Clear()
+        AddMesSlip("ORD240501-0002", {"PK-SPRING", "봄 세트", 1}, {"PK-SPRING", "봄 세트", 1})
+        Configure(check:="False^True^False^True", comport:="^1^0^3^1^0")
+        Start()
+        Scan("ORD240501-0002")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("읽기완료"))
+        Assert.That(Rows(), [Is].EqualTo({New String() {"프로 페이스 카트리지", "1", "0"}, New String() {"수분 젤", "1", "0"}}))
+        Assert.That({MainWindow.txbRequest.Text, MainWindow.txbWork.Text, MainWindow.txbLeftOver.Text}, [Is].EqualTo({"2", "0", "2"}))
+        Scan("110000000031")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+        Scan("110000000032")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+        Assert.That({MainWindow.txbRequest.Text, MainWindow.txbWork.Text, MainWindow.txbLeftOver.Text}, [Is].EqualTo({"2", "2", "0"}))
+        Assert.That(Db.Scalar("SELECT GROUP_CONCAT(PackingCode ORDER BY PackingCode) FROM telranorTesterDB.telranorSalesPackingTbl WHERE ConnectPack = 'ORD240501-0002'"), [Is].EqualTo("110000000031,110000000032"))
+        Assert.That(MainWindow.lbTimeStart.Text, [Is].Not.EqualTo("00:00:00"))
     End Sub
 End Class
