@@ -56,9 +56,31 @@ start_mes() {
   wait_for "curl -s -o /dev/null http://127.0.0.1:3030/"
 }
 
+# Scale stand-in on a virtual serial cable: the program opens $SCALE_PORT (a name its port list shows),
+# the stand-in the other end; weight and protocol are set in $SCALE_CONTROL/weight and .../mode. Mono
+# needs ptyserial.so preloaded to open a pty as a serial port.
+export SCALE_PORT=/dev/ttyUSB9 SCALE_CONTROL=$RUN_DIR/scale PTY_SERIAL=$RUN_DIR/ptyserial.so
+start_scale() {
+  mkdir -p "$SCALE_CONTROL"
+  [ -f "$PTY_SERIAL" ] || gcc -shared -fPIC -o "$PTY_SERIAL" "$ROOT/stubs/Scale/ptyserial.c" -ldl
+  if ! pgrep -f "socat.*$SCALE_CONTROL/cable" >/dev/null; then
+    socat pty,raw,echo=0,link="$SCALE_PORT" pty,raw,echo=0,link="$SCALE_CONTROL/cable" 2>"$RUN_DIR/socat.log" &
+    wait_for "[ -e '$SCALE_PORT' ] && [ -e '$SCALE_CONTROL/cable' ]"
+    # Keeps the program's end open, so socat stays up when the program closes the port.
+    sleep infinity <>"$SCALE_PORT" &
+  fi
+  [ -f "$SCALE_CONTROL/weight" ] || echo 0 >"$SCALE_CONTROL/weight"
+  [ -f "$SCALE_CONTROL/mode" ] || echo cas >"$SCALE_CONTROL/mode"
+  if ! pgrep -f "Scale.exe $SCALE_CONTROL/cable" >/dev/null; then
+    dotnet build "$ROOT/stubs/Scale" -nologo -v q -clp:ErrorsOnly >/dev/null
+    mono "$ROOT/stubs/Scale/bin/Debug/net48/Scale.exe" "$SCALE_CONTROL/cable" "$SCALE_CONTROL" >"$RUN_DIR/scale.log" 2>&1 &
+  fi
+}
+
 start_all() {
   start_mariadb
   start_postgres
   start_cups
   start_mes
+  start_scale
 }

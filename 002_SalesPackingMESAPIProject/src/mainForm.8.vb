@@ -179,7 +179,7 @@ Partial Public Class mainForm
                 If rdbWeightAuto.Checked = True Then
                     ' The result is reset and the start flag set before the dialog opens. In auto
                     ' mode the outcome is the DialogResult. In manual mode it is the weightOkNg
-                    ' value that the dialog leaves behind.
+                    ' value that the dialog sets, reset here too so an earlier box's result never passes.
                     weightOkNg = False
                     weightStart = True
 
@@ -190,6 +190,7 @@ Partial Public Class mainForm
                         Return False
                     End If
                 Else
+                    weightOkNg = False
                     weightForm.ShowDialog()
 
                     If weightOkNg Then

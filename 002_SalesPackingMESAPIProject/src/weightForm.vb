@@ -55,6 +55,7 @@ Public Class weightForm
     End Sub
 
     Private Sub playTimer_Tick(sender As Object, e As EventArgs) Handles playTimer.Tick
+        readWaitingData()
         If mainForm.rdbWeightAuto.Checked = True Then
             ' Auto mode has no stability check. The first positive reading from cmdSerialPort is
             ' compared straight away.
@@ -204,6 +205,7 @@ Public Class weightForm
     End Sub
 
     Private Sub Zero_Timer_Tick(sender As Object, e As EventArgs) Handles ZeroTimer.Tick
+        readWaitingData()
         Try
             If mainForm.rdbWeightAuto.Checked = True Then
                 If zeroSet = True Then
@@ -368,6 +370,14 @@ Public Class weightForm
         ' A failed match or conversion gives 0, the same value as an empty scale.
         Return 0
     End Function
+
+    ''' <summary>
+    ''' Mono never raises SerialPort.DataReceived, so the timers hand the data waiting on a port to its handler.
+    ''' </summary>
+    Private Sub readWaitingData()
+        If QWSerialPort.IsOpen AndAlso QWSerialPort.BytesToRead > 0 Then QWSerialPort_DataReceived(QWSerialPort, Nothing)
+        If cmdSerialPort.IsOpen AndAlso cmdSerialPort.BytesToRead > 0 Then cmdSerialPort_DataReceived(cmdSerialPort, Nothing)
+    End Sub
 
     Private Sub QWSerialPort_DataReceived(sender As Object, e As SerialDataReceivedEventArgs) Handles QWSerialPort.DataReceived
         Try

@@ -1,0 +1,128 @@
+Imports System.IO
+
+' Weighing a box on the scale stand-in in its three modes (J14), the range dialog, the weighing process
+' (J13) and the COM port settings (J15).
+Public Class WeighingTests
+    Inherits StationTest
+
+    Private Shared ReadOnly Port As String = Environment.GetEnvironmentVariable("SCALE_PORT")
+
+    ''' <summary>What lies on the scale stand-in, in grams, and which scale it is.</summary>
+    Private Shared Sub PutOnScale(grams As Integer, Optional mode As String = Nothing)
+        Dim control As String = Environment.GetEnvironmentVariable("SCALE_CONTROL")
+        If mode IsNot Nothing Then File.WriteAllText(Path.Combine(control, "mode"), mode)
+        File.WriteAllText(Path.Combine(control, "weight"), CStr(grams))
+    End Sub
+
+    ''' <summary>Packs two face cartridges (2 x 100 g, tolerance ±50 g) with weighing on in the given mode.</summary>
+    Private Shared Sub PackTwoCartridges()
+        Scan("110000000031")
+        Scan("110000000032")
+    End Sub
+
+    Private Shared Sub StartWeighing(mode As String, weightMode As Integer)
+        PutOnScale(0, mode)
+        AddFaceCartridges("110000000031", "110000000032")
+        AddEvent("봄 행사", FaceCartridge, 2, 10)
+        Configure(check:="True^True^False^False", comport:=Port & "^0^0^" & weightMode & "^0^1")
+        Start()
+        Click(MainWindow.btnChange)
+        PackingListTests.ChoosePacking("봄 행사")
+    End Sub
+
+    ''' <summary>What the weighing dialog showed before anything was put on the scale.</summary>
+    Private Shared waiting As New List(Of String)
+
+    ''' <summary>The dialog is watched with the scale as it is, then empty, then with the box of the given weight.</summary>
+    Private Shared Sub WeighOnce(grams As Integer, closeOnMismatch As Boolean)
+        WhenShown(Of weightForm)(Sub(form)
+                                     Pump(1500)
+                                     waiting.Add(form.lbWeight.Text.Trim())
+                                     PutOnScale(0)
+                                     Pump(1500)
+                                     waiting.Add(form.lbWeight.Text.Trim())
+                                     PutOnScale(grams)
+                                     If closeOnMismatch Then
+                                         WaitUntil(Function() form.lbWeight.Text = "무게 불일치")
+                                         form.Close()
+                                     End If
+                                 End Sub)
+    End Sub
+
+    Private Shared Sub WeighsInRangeAndRefusesOutOfRange(mode As String, weightMode As Integer)
+        StartWeighing(mode, weightMode)
+        waiting.Clear()
+        WeighOnce(230, False)
+        PackTwoCartridges()
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+        Assert.That(Db.Scalar("SELECT Weight FROM telranorTesterDB.telranorSalesPackingTbl WHERE PackingCode = '110000000031'"), [Is].EqualTo(230))
+        Assert.That(waiting, [Is].EqualTo({"저울에 올려주세요", "저울에 올려주세요"}), "an empty scale waits")
+        Db.Exec("DELETE FROM telranorTesterDB.telranorSalesPackingTbl")
+        PutOnScale(0)
+        WeighOnce(260, mode <> "auto")
+        PackTwoCartridges()
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("저장실패"))
+        Assert.That(Db.Scalar("SELECT COUNT(*) FROM telranorTesterDB.telranorSalesPackingTbl"), [Is].EqualTo(0))
+    End Sub
+
+    <Test>
+    Public Sub CasScaleWeighsTheBox()
+        WeighsInRangeAndRefusesOutOfRange("cas", 1)
+        Assert.That(LastShown, [Is].EqualTo("무게 데이터가 일치하지 않습니다. 제품을 확인하여 주십시오."))
+        PutOnScale(500)
+        waiting.Clear()
+        WeighOnce(200, False)
+        PackTwoCartridges()
+        Assert.That(waiting(0), [Is].EqualTo("저울을 비워주세요"), "a loaded scale must be emptied first")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+    End Sub
+
+    <Test>
+    Public Sub WeightCheckerWeighsTheBox()
+        WeighsInRangeAndRefusesOutOfRange("auto", 0)
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("저장실패"))
+    End Sub
+
+    <Test>
+    Public Sub QwScaleWeighsTheBox()
+        WeighsInRangeAndRefusesOutOfRange("qw", 2)
+        Assert.That(LastShown, [Is].EqualTo("무게 데이터가 일치하지 않습니다. 제품을 확인하여 주십시오."))
+    End Sub
+
+    <Test>
+    Public Sub WeighingProcessStoresTheWeightOfAPackedBox()
+        PutOnScale(0, "cas")
+        AddFaceCartridges("110000000031", "110000000032")
+        AddEvent("봄 행사", FaceCartridge, 2, 10)
+        Db.Exec("INSERT INTO telranorTesterDB.telranorSalesPackingTbl (PackingCode, TargetWeight, Pro_Face_Serial) VALUES ('110000000031', 200, '110000000031/110000000032')")
+        Configure(check:="True^True^False^False", comport:=Port & "^1^1^1^0^1")
+        Start()
+        Dim range As String() = Nothing
+        WhenShown(Of weightSettingForm)(Sub(form)
+                                            range = {form.txbLowValue.Text, form.txbHighValue.Text}
+                                            form.btnOK.PerformClick()
+                                        End Sub)
+        PackingListTests.ChoosePacking("봄 행사")
+        WaitUntil(Function() range IsNot Nothing)
+        Assert.That(range, [Is].EqualTo({"150", "250"}))
+        WeighOnce(190, False)
+        Scan("110000000031")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+        Assert.That(Db.Scalar("SELECT Weight FROM telranorTesterDB.telranorSalesPackingTbl WHERE PackingCode = '110000000031'"), [Is].EqualTo(190))
+        Assert.That(Db.Scalar("SELECT CONCAT(AutoWeightCnt, '/', AWProFaceCnt) FROM telranorTesterDB.telranorPackingCount"), [Is].EqualTo("1/2"))
+    End Sub
+
+    <Test>
+    Public Sub ComPortIsScannedConnectedAndSaved()
+        Configure(check:="True^True^False^False")
+        Start()
+        Click(MainWindow.btnOption)
+        Click(MainWindow.cmdSerial)
+        Assert.That(MainWindow.cboComPort.Items.Cast(Of Object)().Select(Function(item) item.ToString()), Does.Contain(Port))
+        MainWindow.cboComPort.SelectedItem = Port
+        Click(MainWindow.cmdSerial)
+        Assert.That(Shown, [Is].Empty)
+        Assert.That(SalesPacking_MES_API_Project.My.MyProject.Forms.weightForm.cmdSerialPort.IsOpen, [Is].True)
+        Assert.That(File.ReadAllText(Path.Combine(BaseDir, "Config", "ComportConfig.ini")), [Is].EqualTo(Port & "^0^0^3^0^1"))
+    End Sub
+End Class
