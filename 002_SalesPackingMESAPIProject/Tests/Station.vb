@@ -114,8 +114,12 @@ Public Module Station
         Click(MainWindow.btnOK)
     End Sub
 
-    Public Sub Click(button As Button)
-        button.PerformClick()
+    Public Sub Click(control As Control)
+        If TypeOf control Is Button Then
+            DirectCast(control, Button).PerformClick()
+        Else
+            control.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+        End If
         Pump(50)
     End Sub
 
