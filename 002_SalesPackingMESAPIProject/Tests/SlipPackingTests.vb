@@ -96,6 +96,29 @@ Public Class SlipPackingTests
     End Sub
 
     <Test>
+    Public Sub SetCodeIsPackedAsTheItemsOfTheSet()
+        AddFaceCartridges("110000000031", "110000000032")
+        AddGel()
+        Db.Exec("INSERT INTO telranorTesterDB.telranorPKCodeTbl (PKCode, ProdCode, ProdCount) VALUES ('PK-SPRING', @p0, 1), ('PK-SPRING', @p1, 1)", FaceCartridge, Gel)
+        AddSlip(Slip, {"PK-SPRING", "봄 세트", 2})
+        Configure(comport:="^1^0^3^0^0")
+        Start()
+        Click(MainWindow.btnOption)
+        Click(MainWindow.rdbMode1)
+        Click(MainWindow.btnOpExit)
+        Scan(Slip)
+        Assert.That(Rows(), [Is].EqualTo({New String() {"프로 페이스 카트리지", "2", "0"}, New String() {"수분 젤", "2", "0"}}))
+        Scan(GelBarcode)
+        Scan(GelBarcode)
+        Scan("110000000031")
+        AnswerInvoice("6071234567")
+        Scan("110000000032")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+        Assert.That(Db.Scalar("SELECT GROUP_CONCAT(CONCAT(Item_Code, ' ', Item_Count, ' ', Packing_Code) ORDER BY Item_Code) FROM telranorOrderDB.telranorOrderTbl"),
+                    [Is].EqualTo(FaceCartridge & " 2 110000000031," & Gel & " 2 110000000031"))
+    End Sub
+
+    <Test>
     Public Sub InvoiceNumberMustBeLongAndNoSlipOrSerial()
         StartWithSlip(1, 0)
         AnswerInvoice("12345")
