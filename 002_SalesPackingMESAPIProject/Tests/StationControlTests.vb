@@ -67,7 +67,9 @@ Public Class StationControlTests
             Assert.That(exitButton, [Is].Not.Empty, "main window shown")
             Dim click As New ProcessStartInfo("xdotool", "mousemove --window " & exitButton.Split(CChar(vbLf))(0) & " 5 5 click 1") With {.UseShellExecute = False}
             Process.Start(click).WaitForExit()
-            Assert.That(running.WaitForExit(15000), [Is].True)
+            Dim ended As Boolean = running.WaitForExit(15000)
+            If Not ended Then running.Kill()
+            Assert.That(ended, [Is].True)
         End Using
     End Sub
 

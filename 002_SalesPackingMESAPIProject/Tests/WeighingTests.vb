@@ -113,6 +113,27 @@ Public Class WeighingTests
     End Sub
 
     <Test>
+    Public Sub WeighingProcessOfTheQrFlowWeighsEachBoxOfTheSlip()
+        PutOnScale(0, "cas")
+        AddFaceCartridges("110000000031")
+        AddGel()
+        Db.Exec("INSERT INTO telranorTesterDB.telranorPKCodeTbl (PKCode, ProdCode, ProdCount) VALUES ('PK-SPRING', @p0, 1), ('PK-SPRING', @p1, 1)", FaceCartridge, Gel)
+        Db.Exec("INSERT INTO telranorTesterDB.telranorSalesPackingTbl (PackingCode, ConnectPack, TargetWeight, Pro_Face_Serial) VALUES ('110000000031', 'ORD240501-0003', 150, '110000000031')")
+        Mes.Clear()
+        AddMesSlip("ORD240501-0003", {"PK-SPRING", "봄 세트", 1})
+        Configure(check:="True^True^False^True", comport:=Port & "^1^1^1^1^0")
+        Start()
+        WhenShown(Of weightSettingForm)(Sub(form) form.btnOK.PerformClick())
+        Scan("ORD240501-0003")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("읽기완료"))
+        WeighOnce(160, False)
+        Scan("110000000031")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+        Assert.That(Db.Scalar("SELECT Weight FROM telranorTesterDB.telranorSalesPackingTbl WHERE PackingCode = '110000000031'"), [Is].EqualTo(160))
+        Assert.That({MainWindow.txbRequest.Text, MainWindow.txbWork.Text, MainWindow.txbLeftOver.Text}, [Is].EqualTo({"1", "1", "0"}))
+    End Sub
+
+    <Test>
     Public Sub ComPortIsScannedConnectedAndSaved()
         Configure(check:="True^True^False^False")
         Start()

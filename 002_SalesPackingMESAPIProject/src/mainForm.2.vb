@@ -654,7 +654,7 @@ autoPass:
                 AverageUpdate(TimeSpan.FromSeconds(CDbl(diffsec)))
 
                 If rdbAuto2.Checked Then
-                    For i As Integer = 0 To txbArrayList.GetLength(1) - 1
+                    For i As Integer = 0 To txbArrayList.GetLength(0) - 1
                         txbArrayList(i, 1).Text = txbArrayList(i, 2).Text
 
                         txbArrayList(i, 0).BackColor = Color.Green
