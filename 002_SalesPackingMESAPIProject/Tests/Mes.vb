@@ -7,13 +7,7 @@ Public Module Mes
     Public Const Password As String = "packer1234"
 
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
-        Using con As New NpgsqlConnection(connection), cmd As New NpgsqlCommand(sql, con)
-            For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("p" & i, values(i))
-            Next
-            con.Open()
-            Return cmd.ExecuteScalar()
-        End Using
+        Return Db.Run(New NpgsqlConnection(connection), sql, values)
     End Function
 
     Public Sub Clear()

@@ -180,19 +180,22 @@ Public Module Db
     Private ReadOnly connection As String = "Server=127.0.0.1;user=root;password=YOUR_PASSWORD;CharSet=utf8mb4;"
 
     Public Sub Exec(sql As String, ParamArray values() As Object)
-        Using con As New MySqlConnection(connection), cmd As New MySqlCommand(sql, con)
-            For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            con.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+        Run(New MySqlConnection(connection), sql, values)
     End Sub
 
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
-        Using con As New MySqlConnection(connection), cmd As New MySqlCommand(sql, con)
+        Return Run(New MySqlConnection(connection), sql, values)
+    End Function
+
+    ''' <summary>Runs sql on a new connection with values as @p0, @p1, ... and returns its first value.</summary>
+    Friend Function Run(con As Data.Common.DbConnection, sql As String, values() As Object) As Object
+        Using connectionUsed As Data.Common.DbConnection = con, cmd As Data.Common.DbCommand = con.CreateCommand()
+            cmd.CommandText = sql
             For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
+                Dim parameter As Data.Common.DbParameter = cmd.CreateParameter()
+                parameter.ParameterName = "@p" & i
+                parameter.Value = values(i)
+                cmd.Parameters.Add(parameter)
             Next
             con.Open()
             Return cmd.ExecuteScalar()
