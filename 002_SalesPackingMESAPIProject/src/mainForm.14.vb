@@ -128,12 +128,6 @@ Partial Public Class mainForm
                 If Val(prodArray(7, i)) <> 0 Then Continue For
 
                 Dim prodCode As Integer = CInt(Val(prodArray(9, i)))
-                If prodCode < 1 Or prodCode > prodDB_max_index Then
-                    errorOut("등록오류")
-                    errorGen("제품 코드를 알 수 없는 품목이 존재합니다. (" & prodArray(0, i) & ")")
-                    Return True
-                End If
-
                 Dim serials As New List(Of String)
                 Do While serials.Count < Val(prodArray(2, i)) And stored(prodCode).Count > 0
                     serials.Add(stored(prodCode).Dequeue())
