@@ -22,7 +22,8 @@ start_mariadb() {
 }
 
 start_postgres() {
-  local dir=$RUN_DIR/postgres bin=/usr/lib/postgresql/15/bin
+  # Outside the work tree: the postgres user, which runs the server, must reach its folder.
+  local dir=${PG_DIR:-/var/tmp/salespacking-postgres} bin=/usr/lib/postgresql/15/bin
   if ! su postgres -c "$bin/pg_isready -h 127.0.0.1 -p 5432" >/dev/null 2>&1; then
     mkdir -p "$dir" && chown postgres "$dir" && chmod 700 "$dir"
     [ -f "$dir/PG_VERSION" ] || su postgres -c "$bin/initdb -D '$dir' -U postgres --auth-host=scram-sha-256 -E UTF8 --locale=C.UTF-8" >"$RUN_DIR/initdb.log"
