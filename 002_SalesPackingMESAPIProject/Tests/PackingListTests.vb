@@ -37,16 +37,18 @@ Public Class PackingListTests
         Assert.That(IO.File.ReadAllText(IO.Path.Combine(BaseDir, "Config", "CountBackUp.ini")), [Is].EqualTo("0"))
     End Sub
 
-    <Test>
-    Public Sub NewFlowPacksTheBoxesOfASetSlipOneAfterAnother()
+    ''' <summary>Set code PK-SPRING: a face cartridge and a gel, with two face cartridges to pack.</summary>
+    Private Shared Sub AddSpringSet()
         AddFaceCartridges("110000000031", "110000000032")
         AddGel()
         Db.Exec("INSERT INTO telranorTesterDB.telranorPKCodeTbl (PKCode, ProdCode, ProdCount) VALUES ('PK-SPRING', @p0, 1), ('PK-SPRING', @p1, 1)", FaceCartridge, Gel)
-        Mes.Clear()
-        AddMesSlip("ORD240501-0002", {"PK-SPRING", "봄 세트", 1}, {"PK-SPRING", "봄 세트", 1})
-        Configure(check:="False^True^False^True", comport:="^1^0^3^1^0")
+    End Sub
+
+    ''' <summary>Loads the two-box slip in the QR flow and packs one face cartridge a box.</summary>
+    Private Shared Sub PackBothBoxesInTheNewFlow(slip As String, check As String)
+        Configure(check:=check, comport:="^1^0^3^1^0")
         Start()
-        Scan("ORD240501-0002")
+        Scan(slip)
         Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("읽기완료"))
         Assert.That(Rows(), [Is].EqualTo({New String() {"프로 페이스 카트리지", "1", "0"}, New String() {"수분 젤", "1", "0"}}))
         Assert.That({MainWindow.txbRequest.Text, MainWindow.txbWork.Text, MainWindow.txbLeftOver.Text}, [Is].EqualTo({"2", "0", "2"}))
@@ -55,7 +57,22 @@ Public Class PackingListTests
         Scan("110000000032")
         Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
         Assert.That({MainWindow.txbRequest.Text, MainWindow.txbWork.Text, MainWindow.txbLeftOver.Text}, [Is].EqualTo({"2", "2", "0"}))
-        Assert.That(Db.Scalar("SELECT GROUP_CONCAT(PackingCode ORDER BY PackingCode) FROM telranorTesterDB.telranorSalesPackingTbl WHERE ConnectPack = 'ORD240501-0002'"), [Is].EqualTo("110000000031,110000000032"))
-        Assert.That(MainWindow.lbTimeStart.Text, [Is].Not.EqualTo("00:00:00"))
+        Assert.That(Db.Scalar("SELECT GROUP_CONCAT(PackingCode ORDER BY PackingCode) FROM telranorTesterDB.telranorSalesPackingTbl WHERE ConnectPack = @p0", slip), [Is].EqualTo("110000000031,110000000032"))
+        Assert.That({MainWindow.lbTimeStart.Text, MainWindow.lbTimeEnd.Text}, Has.None.EqualTo("00:00:00"))
+    End Sub
+
+    <Test>
+    Public Sub NewFlowPacksTheBoxesOfASetSlipOneAfterAnother()
+        AddSpringSet()
+        Mes.Clear()
+        AddMesSlip("ORD240501-0002", {"PK-SPRING", "봄 세트", 1}, {"PK-SPRING", "봄 세트", 1})
+        PackBothBoxesInTheNewFlow("ORD240501-0002", "False^True^False^True")
+    End Sub
+
+    <Test>
+    Public Sub NewFlowWithoutTheApiPacksASetSlipOfTheOrderTable()
+        AddSpringSet()
+        AddSlip("ORD240501-0004", {"PK-SPRING", "봄 세트", 1}, {"PK-SPRING", "봄 세트", 1})
+        PackBothBoxesInTheNewFlow("ORD240501-0004", "False^True^False^False")
     End Sub
 End Class

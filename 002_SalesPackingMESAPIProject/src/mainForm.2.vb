@@ -918,9 +918,8 @@ autoPass:
                 ' Five values per row. For example, 10 values give two items.
                 Dim rowsLimit As Short = CShort(sqlDataQuery.Length / 5 - 1)
                 Dim cntData As Integer = 0
-                ' This path allocates rows 0 to 9 only, so row 10 exists only when the data comes
-                ' from PostgreSQL.
-                ReDim prodArray(9, rowsLimit)
+                ' Eleven rows, as in stateCodeRun_API: PKCodeCheck reads row 10 (the outflow id).
+                ReDim prodArray(10, rowsLimit)
 
 
                 For j = 0 To rowsLimit
