@@ -7,6 +7,6 @@ source scripts/services.sh
 start_all
 dotnet build 002_SalesPackingMESAPIProject/src -nologo -v q -clp:ErrorsOnly
 cd 002_SalesPackingMESAPIProject/src/bin/Debug/net48
-export MONO_IOMAP=all LD_PRELOAD=$PTY_SERIAL FONTCONFIG_FILE=$ROOT/scripts/fonts.conf
+export "${PROGRAM_ENV[@]}"
 if [ -n "${DISPLAY:-}" ]; then exec mono SalesPackingMESAPIProject.exe; fi
 exec xvfb-run -a -s "-screen 0 1920x1080x24" mono SalesPackingMESAPIProject.exe

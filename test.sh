@@ -7,4 +7,4 @@ source scripts/services.sh
 start_all
 dotnet build 002_SalesPackingMESAPIProject/Tests -nologo -v q -clp:ErrorsOnly
 cd 002_SalesPackingMESAPIProject/Tests/bin/Debug/net48
-MONO_IOMAP=all LD_PRELOAD=$PTY_SERIAL FONTCONFIG_FILE=$ROOT/scripts/fonts.conf xvfb-run -a -s "-screen 0 1920x1080x24" mono SalesPackingTests.exe "$@"
+env "${PROGRAM_ENV[@]}" xvfb-run -a -s "-screen 0 1920x1080x24" mono SalesPackingTests.exe "$@"

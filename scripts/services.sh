@@ -61,6 +61,9 @@ start_mes() {
 # the stand-in the other end; weight and protocol are set in $SCALE_CONTROL/weight and .../mode. Mono
 # needs ptyserial.so preloaded to open a pty as a serial port.
 export SCALE_PORT=/dev/ttyUSB9 SCALE_CONTROL=$RUN_DIR/scale PTY_SERIAL=$RUN_DIR/ptyserial.so
+# What the program itself runs with (start.sh, test.sh): backslash paths, the pty as a serial port and the
+# Gulim-like default font its forms are laid out for (scripts/fonts.conf).
+PROGRAM_ENV=(MONO_IOMAP=all LD_PRELOAD="$PTY_SERIAL" FONTCONFIG_FILE="$ROOT/scripts/fonts.conf")
 start_scale() {
   mkdir -p "$SCALE_CONTROL"
   [ -f "$PTY_SERIAL" ] || gcc -shared -fPIC -o "$PTY_SERIAL" "$ROOT/stubs/Scale/ptyserial.c" -ldl
