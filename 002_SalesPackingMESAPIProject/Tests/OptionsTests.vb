@@ -5,19 +5,21 @@ Imports System.Reflection
 Public Class OptionsTests
     Inherits StationTest
 
-    Private Const ManagerId As String = "<MANAGER_ID>"
-    Private Const ManagerPassword As String = "<MANAGER_PASSWORD>"
+    ' The manager account is one of the program's settings (App.config).
+    Private Shared ReadOnly ManagerId As String = Configuration.ConfigurationManager.AppSettings("ManagerId")
+    Private Shared ReadOnly ManagerPassword As String = Configuration.ConfigurationManager.AppSettings("ManagerPassword")
 
-    ''' <summary>Manager login dialog answers: each (id, password) with 확인, then 취소 to go on.</summary>
+    ''' <summary>Manager login dialog answers: each (id, password) with 확인; 취소 if the last leaves it open.</summary>
     Private Shared Sub AnswerManagerLogin(ParamArray entries()() As String)
         For Each entry In entries
+            Dim last As Boolean = entry Is entries.Last()
             WhenShown(Of loginForm)(Sub(form)
                                         form.txbUserid.Text = entry(0)
                                         form.txbUserpw.Text = entry(1)
                                         form.OK.PerformClick()
+                                        If last And form.DialogResult = DialogResult.None Then form.Cancel.PerformClick()
                                     End Sub)
         Next
-        WhenShown(Of loginForm)(Sub(form) form.Cancel.PerformClick())
     End Sub
 
     Private Shared Sub Raise(control As Control, method As String, args As EventArgs)
@@ -37,6 +39,7 @@ Public Class OptionsTests
         AnswerManagerLogin({ManagerId, ManagerPassword})
         Raise(MainWindow.lbPCNum, "OnDoubleClick", EventArgs.Empty)
         WaitUntil(Function() Not SalesPacking_MES_API_Project.My.MyProject.Forms.loginForm.Visible)
+        Assert.That(SalesPacking_MES_API_Project.My.MyProject.Forms.loginForm.DialogResult, [Is].EqualTo(DialogResult.OK), "a good login closes the dialog")
         Assert.That(MainWindow.txbPCNum.Enabled, [Is].True)
     End Sub
 

@@ -21,6 +21,9 @@ Module Program
     Private Class Listener
         Implements ITestListener
         Private ReadOnly output As IO.TextWriter
+        Private passed, failed As Integer
+        ''' <summary>Ends the run when a test hangs (the program's own code can loop on the UI thread).</summary>
+        Private watchdog As Threading.Timer
 
         Sub New(writer As IO.TextWriter)
             output = writer
@@ -28,15 +31,25 @@ Module Program
 
         Public Sub TestFinished(result As ITestResult) Implements ITestListener.TestFinished
             If result.Test.IsSuite Then Return
+            watchdog.Dispose()
             If result.ResultState.Status = TestStatus.Passed Then
+                passed += 1
                 output.WriteLine("PASS " & result.FullName)
             Else
+                failed += 1
                 output.WriteLine("FAIL " & result.FullName & ": " & result.Message & vbLf & result.StackTrace)
             End If
             output.Flush()
         End Sub
 
         Public Sub TestStarted(test As ITest) Implements ITestListener.TestStarted
+            If test.IsSuite Then Return
+            watchdog = New Threading.Timer(Sub(state)
+                                               output.WriteLine("FAIL " & test.FullName & ": still running after 3 minutes")
+                                               output.WriteLine(passed & " passed, " & failed + 1 & " failed")
+                                               output.Flush()
+                                               Environment.Exit(1)
+                                           End Sub, Nothing, 180000, Threading.Timeout.Infinite)
         End Sub
 
         Public Sub TestOutput(testOutput As TestOutput) Implements ITestListener.TestOutput

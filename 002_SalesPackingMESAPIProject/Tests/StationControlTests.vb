@@ -16,12 +16,23 @@ Public Class StationControlTests
         Start()
         Assert.That({MainWindow.txbCount.Text, MainWindow.txbProFace.Text, MainWindow.txbLuxFace.Text}, [Is].EqualTo({"1", "2", "0"}))
         Dim shownCount As String = Nothing
+        Dim inFront As IEnumerable(Of String) = Nothing
         WhenShown(Of countForm)(Sub(form)
                                     shownCount = form.txbProFace.Text
+                                    ' The panel of each case count box is the one shown at its place.
+                                    inFront = {form.txbMaxSMint, form.txbMaxPeach, form.txbMaxSafPp, form.txbcasemaxwoodi}.Select(
+                                        Function(box) form.gbMaxCase.GetChildAtPoint(box.Parent.Location + New Drawing.Size(1, 1), GetChildAtPointSkip.Invisible).Name).ToList()
                                     form.Close()
                                 End Sub)
         Click(MainWindow.btnMore)
         Assert.That(shownCount, [Is].EqualTo("2"))
+        Assert.That(inFront, [Is].EqualTo({"pnMaxSMint", "pnMaxPeach", "pnMaxSafPp", "pncasemaxwoodi"}))
+        ' Today's line is read whole, also under a short first line and with no line break after it.
+        Dim countFile As String = IO.Path.Combine(BaseDir, "PackingCount", Format(Now, "yyyy_MM") & ".csv")
+        IO.File.WriteAllText(countFile, "DATE" & vbCrLf & IO.File.ReadAllLines(countFile).Last())
+        Start()
+        Assert.That({MainWindow.txbCount.Text, MainWindow.txbProFace.Text, MainWindow.txbLuxFace.Text}, [Is].EqualTo({"1", "2", "0"}))
+        Assert.That(Shown, [Is].Empty)
     End Sub
 
     <Test>

@@ -7,11 +7,30 @@ Public Class WeighingTests
 
     Private Shared ReadOnly Port As String = Environment.GetEnvironmentVariable("SCALE_PORT")
 
-    ''' <summary>What lies on the scale stand-in, in grams, and which scale it is.</summary>
-    Private Shared Sub PutOnScale(grams As Integer, Optional mode As String = Nothing)
-        Dim control As String = Environment.GetEnvironmentVariable("SCALE_CONTROL")
-        If mode IsNot Nothing Then File.WriteAllText(Path.Combine(control, "mode"), mode)
-        File.WriteAllText(Path.Combine(control, "weight"), CStr(grams))
+    Private Shared ReadOnly Control As String = Environment.GetEnvironmentVariable("SCALE_CONTROL")
+
+    ''' <summary>What lies on the scale stand-in, in grams, which scale it is and the CAS scale's status letter.</summary>
+    Private Shared Sub PutOnScale(grams As Integer, Optional mode As String = Nothing, Optional status As String = Nothing)
+        If mode IsNot Nothing Then File.WriteAllText(Path.Combine(Control, "mode"), mode)
+        If status IsNot Nothing Then File.WriteAllText(Path.Combine(Control, "status"), status)
+        File.WriteAllText(Path.Combine(Control, "weight"), CStr(grams))
+    End Sub
+
+    ''' <summary>Bytes of no scale protocol on the cable to the program, for a while.</summary>
+    Private Shared Sub SendLineNoise(milliseconds As Integer)
+        Dim until As Date = Now.AddMilliseconds(milliseconds)
+        Dim noise As New Threading.Thread(Sub()
+                                              Dim bytes As Byte() = Text.Encoding.ASCII.GetBytes("~~ 0.0 kg ~~ 12345 ~~")
+                                              Using cable As New FileStream(Path.Combine(Control, "cable"), FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
+                                                  Do While Now < until
+                                                      cable.Write(bytes, 0, bytes.Length)
+                                                      Threading.Thread.Sleep(50)
+                                                  Loop
+                                              End Using
+                                          End Sub) With {.IsBackground = True}
+        noise.Start()
+        Pump(milliseconds)
+        noise.Join()
     End Sub
 
     ''' <summary>Packs two face cartridges (2 x 100 g, tolerance ±50 g) with weighing on in the given mode.</summary>
@@ -75,6 +94,29 @@ Public Class WeighingTests
         PackTwoCartridges()
         Assert.That(waiting(0), [Is].EqualTo("저울을 비워주세요"), "a loaded scale must be emptied first")
         Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+        ' Line noise, then readings that stay unstable, hold the weighing until the scale answers steadily.
+        Db.Exec("DELETE FROM telranorTesterDB.telranorSalesPackingTbl")
+        PutOnScale(0)
+        Dim unstableShown As Boolean = False
+        WhenShown(Of weightForm)(Sub(form)
+                                     Pump(1500)
+                                     PutOnScale(0, "qw")
+                                     SendLineNoise(3000)
+                                     PutOnScale(220, "cas", "U")
+                                     Using settle As New Threading.Timer(Sub(state) PutOnScale(220, status:="S"), Nothing, 10000, Threading.Timeout.Infinite)
+                                         Dim until As Date = Now.AddSeconds(8)
+                                         Do Until form.lbWeight.Text = "무게 측정 불안정" Or Now > until
+                                             Pump(50)
+                                         Loop
+                                         unstableShown = form.lbWeight.Text = "무게 측정 불안정"
+                                     End Using
+                                     PutOnScale(220, status:="S")
+                                 End Sub)
+        PackTwoCartridges()
+        Assert.That(unstableShown, [Is].True, "an unstable reading is reported, not waited on")
+        Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
+        Assert.That(Db.Scalar("SELECT Weight FROM telranorTesterDB.telranorSalesPackingTbl WHERE PackingCode = '110000000031'"), [Is].EqualTo(220))
+        Assert.That(Shown.Where(Function(text) text.StartsWith("DataReceived")), [Is].Empty, "line noise is no error")
     End Sub
 
     <Test>
@@ -94,6 +136,9 @@ Public Class WeighingTests
         PutOnScale(0, "cas")
         AddFaceCartridges("110000000031", "110000000032")
         AddEvent("봄 행사", FaceCartridge, 2, 10)
+        ' A lifting toner (comDB 80) goes into the box too.
+        Db.Exec("INSERT INTO telranorTesterDB.telranorComponentTbl (ItemCode,ProdCode,ItemName,Barcode,Weight) VALUES ('GIFT-LT',80,'리프팅 토너','8801234580',0)")
+        AddEvent("봄 행사", "GIFT-LT", 1, 10)
         Db.Exec("INSERT INTO telranorTesterDB.telranorSalesPackingTbl (PackingCode, TargetWeight, Pro_Face_Serial) VALUES ('110000000031', 200, '110000000031/110000000032')")
         Configure(check:="True^True^False^False", comport:=Port & "^1^1^1^0^1")
         Start()
@@ -109,7 +154,7 @@ Public Class WeighingTests
         Scan("110000000031")
         Assert.That(MainWindow.txbResult.Text, [Is].EqualTo("등록완료"))
         Assert.That(Db.Scalar("SELECT Weight FROM telranorTesterDB.telranorSalesPackingTbl WHERE PackingCode = '110000000031'"), [Is].EqualTo(190))
-        Assert.That(Db.Scalar("SELECT CONCAT(AutoWeightCnt, '/', AWProFaceCnt) FROM telranorTesterDB.telranorPackingCount"), [Is].EqualTo("1/2"))
+        Assert.That(Db.Scalar("SELECT CONCAT(AutoWeightCnt, '/', AWProFaceCnt, '/', AWElesqLiftingTonercnt) FROM telranorTesterDB.telranorPackingCount"), [Is].EqualTo("1/2/1"))
     End Sub
 
     <Test>

@@ -605,6 +605,7 @@ Partial Class countForm
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(105, 34)
         Me.Panel4.TabIndex = 9
+        Me.Panel4.Visible = False
         '
         'TextBox4
         '
@@ -663,6 +664,7 @@ Partial Class countForm
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(105, 34)
         Me.Panel3.TabIndex = 8
+        Me.Panel3.Visible = False
         '
         'TextBox3
         '
@@ -750,6 +752,7 @@ Partial Class countForm
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(113, 34)
         Me.Panel2.TabIndex = 6
+        Me.Panel2.Visible = False
         '
         'TextBox2
         '
@@ -986,6 +989,7 @@ Partial Class countForm
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(105, 34)
         Me.Panel1.TabIndex = 2
+        Me.Panel1.Visible = False
         '
         'TextBox1
         '

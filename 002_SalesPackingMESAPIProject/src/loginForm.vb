@@ -7,9 +7,9 @@ Public Class loginForm
     Private idAPI As String = "userid"
     Private pwAPI As String = "password"
 
-    '관리자
-    Private managerID As String = "<MANAGER_ID>"
-    Private managerPW As String = "<MANAGER_PASSWORD>"
+    '관리자 (App.config)
+    Private managerID As String = System.Configuration.ConfigurationManager.AppSettings("ManagerId")
+    Private managerPW As String = System.Configuration.ConfigurationManager.AppSettings("ManagerPassword")
 
     Public loginMode As Boolean
 
@@ -85,6 +85,8 @@ Public Class loginForm
             Else
                 If useUserID = managerID And uPW = managerPW Then
                     runSwitch = True
+                    Me.DialogResult = DialogResult.OK
+                    Me.Close()
                 Else
                     MsgBox("아이디 혹은 비밀번호를 잘못 입력하였습니다.", 48)
                     txbUserid.Focus()

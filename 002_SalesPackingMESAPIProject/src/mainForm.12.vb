@@ -135,16 +135,16 @@ Partial Public Class mainForm
                 If txblaBro.Text.Replace(" ", "") <> "" Then
                     If txblaZeb.Text.Replace(" ", "") <> "" Then
                         If printerState() = True Then
-                            ' The printer name is lowercased but the keyword is not, so a keyword
-                            ' only matches when it is entered in lowercase. Brother is tested
+                            ' The printer name and the keyword are both lowercased, so case does
+                            ' not matter. Brother is tested
                             ' first, so a name containing both keywords prints as Brother.
-                            If InStr(txbPrintName.Text.ToLower, txblaBro.Text) > 0 Then 'brother 프린터 사용 명령어
+                            If InStr(txbPrintName.Text.ToLower, txblaBro.Text.ToLower) > 0 Then 'brother 프린터 사용 명령어
                                 If brotherPrintPlay() = True Then
                                     Return True
                                 Else
                                     Return False
                                 End If
-                            ElseIf InStr(txbPrintName.Text.ToLower, txblaZeb.Text) > 0 Then ' zebra 프린터 사용 명령어
+                            ElseIf InStr(txbPrintName.Text.ToLower, txblaZeb.Text.ToLower) > 0 Then ' zebra 프린터 사용 명령어
                                 If zebraPrintPlay() = True Then
                                     Return True
                                 Else
@@ -191,6 +191,7 @@ Partial Public Class mainForm
                     Dim tc As Boolean = m_document.SetPrinter(txbPrintName.Text, True)
 
                     If tc = False Then
+                        m_document.Close()
                         errorOut("인쇄오류")
                         errorGen("프린터가 인쇄할 준비를 하지 못했습니다.")
                         Return False

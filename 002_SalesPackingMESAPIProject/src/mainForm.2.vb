@@ -167,7 +167,8 @@ Partial Public Class mainForm
             ' A missing file or no line for today leaves the counts as they are and still returns
             ' True.
             If Not UBound(Split(fileData, todaydata)) > 0 Then GoTo skip
-            fileData = Mid(fileData, InStr(fileData, todaydata), InStr(fileData, vbCrLf) - 1)
+            ' Today's line runs to the next line break or to the end of the file.
+            fileData = Split(Mid(fileData, InStr(fileData, todaydata)), vbCrLf)(0)
 
             viewCountSet(fileData)
 skip:
@@ -252,6 +253,7 @@ errorSkip:
             Next
         ElseIf dgvEvent.Rows.Count = 1 Then
             cboPacking.Text = "없음"
+            Return
         Else
             errorOut("데이터오류")
             errorGen("저장된 패킹 리스트를 불러오는데 오류가 발생하였습니다.")
@@ -839,7 +841,7 @@ autoPass:
         Return True
     End Function
     Private Function stateInfoRun() As Boolean
-        DBCmd = "SELECT Orderer_Name,Phone_Number FROM " & mySQLAddress.applyOrderDB & " WHERE Order_Code = '" & escapeMySqlText(playCode) & "' GROUP BY Order_Code"
+        DBCmd = "SELECT Orderer_Name,Phone_Number FROM " & mySQLAddress.applyOrderDB & " WHERE Order_Code = '" & escapeMySqlText(playCode) & "' GROUP BY Orderer_Name,Phone_Number"
 
         If DBQueryReader(DBCmd) Then
 

@@ -231,9 +231,9 @@ Partial Public Class mainForm
         ' A count above zero, or the "False" string that the code treats as a failed query,
         ' refuses the scan unless the duplicate is deleted below.
         If CStr(DBQueryScalar(DBCmd)) > "0" Or DBQueryScalar(DBCmd) = "False" Then
-            ' Deleting a duplicate is offered only with rdbMode2 checked and rdbAuto1 created.
+            ' Deleting a duplicate is offered only with rdbMode2 and rdbAuto1 checked.
             ' Otherwise a duplicate always refuses the scan.
-            If rdbMode2.Checked = True And rdbAuto1.Created = True Then
+            If rdbMode2.Checked = True And rdbAuto1.Checked = True Then
                 If MsgBox("중복된 데이터가 존재합니다. 해당 바코드 데이터를 삭제하시겠습니까?", MsgBoxStyle.Exclamation + vbOKCancel) = vbOK Then
                     Call failDataReset(playCode)
 

@@ -107,9 +107,11 @@ Partial Public Class mainForm
                 Return -1
         End Select
 
-        If ScanArray(num, 2) = o And ScanArray(num, 3) = s Then
+        ' ScanArray holds a row per column: its shots are fields 2 and 3 of column num (as in runShotFunc).
+        If ScanArray(2, num) = o And ScanArray(3, num) = s Then
             runcount = runShotFunc(num, runcount)
         End If
+        Return runcount
     End Function
 
     ''' <summary>

@@ -645,13 +645,14 @@ Partial Public Class mainForm
             saveDir = saveName & "\" & eventLogName & ".csv"
 
             '첫 줄 설정과 이후 데이터 출력줄 설정
-            distLogData = eventTime & "," & packingCode & "," & logDataSet()
+            distLogData = logDataSet()
 
             If distLogData = "FAIL" Then
                 errorOut("저장오류")
                 errorGen("LogDataPacking에 저장할 데이터가 잘못되었습니다.")
                 Return True
             End If
+            distLogData = eventTime & "," & packingCode & "," & distLogData
 
             '파일 결손 유무를 확인한뒤 쓰기 진행
             If System.IO.File.Exists(saveDir) Then

@@ -32,12 +32,12 @@ Partial Public Class mainForm
             Dim saveData As String
 
             saveData = saveLocalCount()
-            saveData = saveDate & "," & saveData
             If saveData = "N" Then
                 errorOut("저장오류")
                 errorGen("로컬 세이브 데이터를 처리하는 도중 오류가 발생하였습니다.")
                 Return True
             End If
+            saveData = saveDate & "," & saveData
 
             Dim saveResult As String
 
@@ -297,7 +297,7 @@ Partial Public Class mainForm
 
     ''' <summary>
     ''' Order rows are cleared rather than deleted, because in the update paths they existed before
-    ''' this packing.
+    ''' this packing. The MES path of orderSave inserts its rows, so there they are deleted.
     ''' </summary>
     Private Sub orderFailBack(packnum As String)
         DBCmd = "SELECT COUNT(Packing_Code) FROM " & mySQLAddress.applyOrderDB & " WHERE Packing_Code = '" & sqlText(packnum) & "'"
@@ -308,7 +308,8 @@ Partial Public Class mainForm
         Else
             If reValue > 0 Then
                 DBCmd = "UPDATE " & mySQLAddress.applyOrderDB & " SET Invoice_Number = NULL, Packing_Code = NULL, Serial_Number = NULL, release_state = NULL WHERE Packing_Code = '" & sqlText(packnum) & "'"
-                If DBCommand(DBCmd) = False Then
+                If modeSwitch = False And loginForm.loginUse And ckbAPIuse.Checked = True Then DBCmd = "DELETE FROM " & mySQLAddress.applyOrderDB & " WHERE Packing_Code = @p0"
+                If DBCommand(DBCmd, packnum) = False Then
                     MsgBox("삭제하지 못했습니다.", vbCritical)
                 End If
             End If
@@ -495,13 +496,13 @@ Partial Public Class mainForm
                 ' Rows with prodArray(7) equal to zero also send their serials. The other rows
                 ' send only the count and invoice.
                 If apiArray(7, c) = 0 Then
-                    If invoiceCode = "NULL" Then
+                    If invoiceCode = String.Empty Then
                         saveData = "{""expectedOutCount"":" & apiArray(2, c) & ",""serialNumber"":""" & apiArray(6, c) & """}"
                     Else
                         saveData = "{""expectedOutCount"":" & apiArray(2, c) & ",""serialNumber"":""" & apiArray(6, c) & """,""invoiceNumber"":""" & invoiceCode & """}"
                     End If
                 Else
-                    If invoiceCode = "NULL" Then
+                    If invoiceCode = String.Empty Then
                         saveData = "{""expectedOutCount"":" & apiArray(2, c) & "}"
                     Else
                         saveData = "{""expectedOutCount"":" & apiArray(2, c) & ",""invoiceNumber"":""" & invoiceCode & """}"
@@ -518,13 +519,13 @@ Partial Public Class mainForm
         Else
             For c = 0 To prodArray.GetLength(1) - 1
                 If prodArray(7, c) = 0 Then
-                    If invoiceCode = "NULL" Then
+                    If invoiceCode = String.Empty Then
                         saveData = "{""expectedOutCount"":" & prodArray(2, c) & ",""serialNumber"":""" & prodArray(6, c) & """}"
                     Else
                         saveData = "{""expectedOutCount"":" & prodArray(2, c) & ",""serialNumber"":""" & prodArray(6, c) & """,""invoiceNumber"":""" & invoiceCode & """}"
                     End If
                 Else
-                    If invoiceCode = "NULL" Then
+                    If invoiceCode = String.Empty Then
                         saveData = "{""expectedOutCount"":" & prodArray(2, c) & "}"
                     Else
                         saveData = "{""expectedOutCount"":" & prodArray(2, c) & ",""invoiceNumber"":""" & invoiceCode & """}"
@@ -556,7 +557,7 @@ Partial Public Class mainForm
                 For c As Double = 0 To apiArray(2, apiNum) - 1
                     ' apiSum is the number of "/" separators in the serials passed in and is fixed
                     ' before the loop. When c reaches it, only one serial is left and it is
-                    ' appended whole. If more serials are asked for than exist, Mid raises and
+                    ' appended whole, so none is returned. If more serials are asked for than exist, Mid raises and
                     ' "FAIL" is returned.
                     If c = apiSum Then
                         If apiArray(6, apiNum) = String.Empty Then
@@ -564,6 +565,7 @@ Partial Public Class mainForm
                         Else
                             apiArray(6, apiNum) = apiArray(6, apiNum) & "/" & serStr
                         End If
+                        serStr = String.Empty
                     Else
                         Dim preFix As String = Mid(serStr, 1, InStr(serStr, "/") - 1)
                         serStr = Mid(serStr, InStr(serStr, "/") + 1, serStr.Length)
@@ -593,13 +595,13 @@ Partial Public Class mainForm
         Dim saveData As String  'API Serial 데이터 관련 추출
 
         If prodArray(7, num) = 0 Then
-            If invoiceCode = "NULL" Then
+            If invoiceCode = String.Empty Then
                 saveData = "{""expectedOutCount"":" & prodArray(2, num) & ",""serialNumber"":""" & prodArray(6, num) & """}"
             Else
                 saveData = "{""expectedOutCount"":" & prodArray(2, num) & ",""serialNumber"":""" & prodArray(6, num) & """,""invoiceNumber"":""" & invoiceCode & """}"
             End If
         Else
-            If invoiceCode = "NULL" Then
+            If invoiceCode = String.Empty Then
                 saveData = "{""expectedOutCount"":" & prodArray(2, num) & "}"
             Else
                 saveData = "{""expectedOutCount"":" & prodArray(2, num) & ",""invoiceNumber"":""" & invoiceCode & """}"
@@ -623,9 +625,10 @@ Partial Public Class mainForm
 
     Private Function dbPackNumCompare(choiceNum As String) As Boolean
         DBCmd = "SELECT COUNT(PackingCode) FROM " & mySQLAddress.applySalesDB & " WHERE PackingCode = '" & sqlText(choiceNum) & "'"
-        ' Val turns the "False" failure marker into 0, so a failed count is treated as no
-        ' duplicate. Returns True when the code is already used.
-        If Val(DBQueryScalar(DBCmd)) > 0 Then
+        ' A failed count (the "False" marker) refuses the code as well. Returns True when the
+        ' code is already used.
+        Dim packCount As String = DBQueryScalar(DBCmd)
+        If Val(packCount) > 0 Or packCount = "False" Then
             errorOut("등록오류")
             errorGen("중복된 패킹 코드가 존재합니다.")
             Return True

@@ -482,11 +482,10 @@ Partial Public Class mainForm
                 countDate = Mid(playCode, InStr(playCode, codeState(1)) + codeState(1).Length, InStr(playCode, "-") - codeState(1).Length - 1)
 
                 If countDate.Length = 6 Then
-                    ' Six digits are read as YYMMDD and become "20YY-MM-DD". Any other length
-                    ' falls through and reports a format error.
+                    ' Six digits are read as YYMMDD and become "20YY-MM-DD". Any other length,
+                    ' or digits that are no calendar date, fall through and report a format error.
                     countDate = 20 & Mid(countDate, 1, 2) & "-" & Mid(countDate, 3, 2) & "-" & Mid(countDate, 5, 2)
-                    mesDate = Convert.ToDateTime(countDate)
-                    Return False
+                    If Date.TryParse(countDate, mesDate) Then Return False
                 End If
             End If
         End If

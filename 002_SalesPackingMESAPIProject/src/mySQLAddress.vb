@@ -590,7 +590,7 @@ Module mySQLAddress
                 countCommand(prodInCount.Length + 77) = "AWGoldshopbagcnt"
                 countCommand(prodInCount.Length + 78) = "AWMorNigshotsetcnt"
                 countCommand(prodInCount.Length + 79) = "AWCTBoxcnt"
-                countCommand(prodInCount.Length + 80) = "AWlesqLiftingTonercnt"
+                countCommand(prodInCount.Length + 80) = "AWElesqLiftingTonercnt"
                 countCommand(prodInCount.Length + 81) = "AWElesqLiftingCeamcnt"
                 countCommand(prodInCount.Length + 82) = "AWElesqLiftingECreamcnt"
                 countCommand(prodInCount.Length + 83) = "AWElesqLiftingAmpcnt"

@@ -56,11 +56,12 @@ Module mySQLModule
         End Try
     End Function
 
-    Public Function DBCommand(cmdStr As String) As Boolean
+    Public Function DBCommand(cmdStr As String, ParamArray values() As Object) As Boolean
         Try
             Database_Use()
             sqlCmd.CommandText = cmdStr
             sqlCmd.Connection = sqlCon
+            setParameters(values)
             sqlCmd.ExecuteNonQuery()
             DBClose()
             Return True
@@ -77,9 +78,11 @@ Module mySQLModule
             sqlCmd.CommandText = cmdStr
             sqlCmd.Connection = sqlCon
             Dim ScalarDT As String = CStr(sqlCmd.ExecuteScalar())
+            DBClose()
             Return ScalarDT
         Catch ex As Exception
             MsgBox("MySQL Command Error:" & vbNewLine & Err.Description)
+            DBClose()
             ' On error this returns the text "False", so callers must compare against that string.
             Return "False"
         End Try
@@ -102,11 +105,7 @@ Module mySQLModule
             Database_Use()
             sqlCmd.CommandText = cmdStr
             sqlCmd.Connection = sqlCon
-            ' Values are passed as the parameters @p0, @p1, ... of cmdStr.
-            sqlCmd.Parameters.Clear()
-            For p As Integer = 0 To values.Length - 1
-                sqlCmd.Parameters.AddWithValue("@p" & p, values(p))
-            Next
+            setParameters(values)
             sqlData = sqlCmd.ExecuteReader()
 
             fieldsCnt = sqlData.FieldCount
@@ -124,7 +123,7 @@ Module mySQLModule
 
                 For elementsCnt = 0 To fieldsCnt - 1
                     datatype = sqlData.GetDataTypeName(elementsCnt)
-                    If datatype = "DATE" Then
+                    If datatype = "DATE" AndAlso Not sqlData.IsDBNull(elementsCnt) Then
                         getDBdata = sqlData.GetDateTime(elementsCnt)
                     Else
                         getDBdata = sqlData.GetValue(elementsCnt)
@@ -148,4 +147,14 @@ Module mySQLModule
             Return CInt(0)
         End Try
     End Function
+
+    ''' <summary>
+    ''' Values are passed as the parameters @p0, @p1, ... of the command text.
+    ''' </summary>
+    Private Sub setParameters(values() As Object)
+        sqlCmd.Parameters.Clear()
+        For p As Integer = 0 To values.Length - 1
+            sqlCmd.Parameters.AddWithValue("@p" & p, values(p))
+        Next
+    End Sub
 End Module

@@ -119,11 +119,12 @@ Module scaleMoudule
                 Return "START"
 
             ElseIf Len(rxMessage) > 14 Then
-                If Mid(rxMessage, (InStr(rxMessage, Chr(&H1))), 2) = Chr(&H1) & Chr(&H2) Then
+                ' Without SOH (or, below, ETX) InStr gives 0, which Mid does not take: the bytes are no frame.
+                If InStr(rxMessage, Chr(&H1)) > 0 AndAlso Mid(rxMessage, (InStr(rxMessage, Chr(&H1))), 2) = Chr(&H1) & Chr(&H2) Then
                     ' Trims everything before SOH and after EOT, so MeasureScale checks the length
                     ' from SOH through EOT.
                     rxMessage = Mid(rxMessage, (InStr(rxMessage, Chr(&H1))), Len(rxMessage))
-                    If Mid(rxMessage, (InStr(rxMessage, Chr(&H3))), 2) = Chr(&H3) & Chr(&H4) Then
+                    If InStr(rxMessage, Chr(&H3)) > 0 AndAlso Mid(rxMessage, (InStr(rxMessage, Chr(&H3))), 2) = Chr(&H3) & Chr(&H4) Then
                         rxMessage = Mid(rxMessage, 1, InStr(rxMessage, Chr(&H4)))
                         Return "COMPLETE"
                     End If

@@ -124,7 +124,8 @@ Public Class weightForm
                 End If
             Else
                 Dim scaleValue As String = Mid(scaleMoudule.MeasureScale(200), 2, weight.Length)
-                If scaleValue > 5 Then
+                ' A timed-out or failed read ("TIMEOUT", "FAIL") has no number: Val gives 0 and the next tick reads again.
+                If Val(scaleValue) > 5 Then
                     statusTimer.Enabled = False
                     lbWeight.BackColor = Color.Yellow
                     lbWeight.Text = "측정중"
@@ -148,6 +149,8 @@ Public Class weightForm
                     Else
                         lbWeight.Text = "무게 측정 불안정"
                         lbWeight.BackColor = Color.Red
+                        ' Measuring goes on at the next tick.
+                        playTimer.Enabled = True
                     End If
                 End If
             End If
@@ -315,7 +318,11 @@ Public Class weightForm
                     Return False
                 End If
             Else
+                ' Up to RetryCnt rounds of two readings; a scale that never reports stable gives False.
+                Dim tryCnt As Integer = 0
                 Do While True
+                    tryCnt += 1
+                    If tryCnt > scaleMoudule.RetryCnt Then Return False
                     For i As Integer = 0 To 1
                         Me.weight(i) = scaleMoudule.MeasureScale(200)
                         If Mid(Me.weight(i), 1, 1) = "U" Then

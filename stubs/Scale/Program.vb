@@ -1,9 +1,10 @@
 ' Stand-in for the packing station's scale (a device, not to be had here). It sits on one end of a
 ' virtual serial cable (a socat pty pair; the program opens the other end) and speaks the three ways the
-' program reads a scale. What lies on the scale and which scale it is are set while it runs, in two files
-' of its control folder: "weight" (grams; 0 is an empty scale) and "mode" (cas, auto or qw).
+' program reads a scale. What lies on the scale and which scale it is are set while it runs, in files of
+' its control folder: "weight" (grams; 0 is an empty scale), "mode" (cas, auto or qw) and "status" (the
+' CAS status letter; S when the file is missing).
 '   cas   CAS scale: ENQ is answered with ACK, DC1 with the frame
-'         SOH STX status(S = stable) sign weight(6, grams) unit(3) ETX EOT
+'         SOH STX status(S = stable, U = unstable) sign weight(6, grams) unit(3) ETX EOT
 '   auto  weight checker: every 500 ms the weight in kg, ended by CR
 '   qw    QW scale: every 500 ms a line such as "1234 g"
 ' Usage: mono Scale.exe <cable end> <control folder>
@@ -38,7 +39,7 @@ Module Program
             If request < 0 Then Return
             If Setting("mode", "cas") <> "cas" Then Continue Do
             If request = 5 Then Send(Chr(6))
-            If request = 17 Then Send(Chr(1) & Chr(2) & "S " & CStr(Weight()).PadLeft(6) & "  g" & Chr(3) & Chr(4))
+            If request = 17 Then Send(Chr(1) & Chr(2) & Setting("status", "S") & " " & CStr(Weight()).PadLeft(6) & "  g" & Chr(3) & Chr(4))
         Loop
     End Sub
 

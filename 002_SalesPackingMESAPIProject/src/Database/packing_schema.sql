@@ -75,8 +75,7 @@ CREATE TABLE IF NOT EXISTS telranorTesterDB.telranorSalesPackingTbl (
   KEY (`PackingCode`), KEY (`ConnectPack`)
 ) DEFAULT CHARSET=utf8mb4;
 
--- One row per day (DATETIME = 'yyyy-MM-dd'): the plain, AP and AW day totals. The AW count of
--- ElesqLiftingToner is read as AWElesqLiftingTonercnt but written as AWlesqLiftingTonercnt: both exist.
+-- One row per day (DATETIME = 'yyyy-MM-dd'): the plain, AP and AW day totals.
 CREATE TABLE IF NOT EXISTS telranorTesterDB.telranorPackingCount (
   `NUMBER` INT AUTO_INCREMENT PRIMARY KEY, `DATETIME` DATETIME NOT NULL,
   `PackingCount` INT NOT NULL DEFAULT 0, `ProSetCnt` INT NOT NULL DEFAULT 0, `LuxSetCnt` INT NOT NULL DEFAULT 0, `ProFaceCnt` INT NOT NULL DEFAULT 0,
@@ -163,13 +162,12 @@ CREATE TABLE IF NOT EXISTS telranorTesterDB.telranorPackingCount (
   `AWBeautyshopbagcnt` INT NOT NULL DEFAULT 0, `AWGummycnt` INT NOT NULL DEFAULT 0, `AWStickjellycnt` INT NOT NULL DEFAULT 0, `AWNewyearbagcnt` INT NOT NULL DEFAULT 0,
   `AWEmsbeltcnt` INT NOT NULL DEFAULT 0, `AWBeltbagcnt` INT NOT NULL DEFAULT 0, `AWDayshot2cnt` INT NOT NULL DEFAULT 0, `AWElixircnt` INT NOT NULL DEFAULT 0,
   `AWElixirpremiumcnt` INT NOT NULL DEFAULT 0, `AWEmsbeltcontrollsetcnt` INT NOT NULL DEFAULT 0, `AWFabricBagcnt` INT NOT NULL DEFAULT 0, `AWGoldshopbagcnt` INT NOT NULL DEFAULT 0,
-  `AWMorNigshotsetcnt` INT NOT NULL DEFAULT 0, `AWCTBoxcnt` INT NOT NULL DEFAULT 0, `AWlesqLiftingTonercnt` INT NOT NULL DEFAULT 0, `AWElesqLiftingCeamcnt` INT NOT NULL DEFAULT 0,
+  `AWMorNigshotsetcnt` INT NOT NULL DEFAULT 0, `AWCTBoxcnt` INT NOT NULL DEFAULT 0, `AWElesqLiftingTonercnt` INT NOT NULL DEFAULT 0, `AWElesqLiftingCeamcnt` INT NOT NULL DEFAULT 0,
   `AWElesqLiftingECreamcnt` INT NOT NULL DEFAULT 0, `AWElesqLiftingAmpcnt` INT NOT NULL DEFAULT 0, `AWElesqAquaTonercnt` INT NOT NULL DEFAULT 0, `AWElesqAquaCeamcnt` INT NOT NULL DEFAULT 0,
   `AWElesqAquaECreamcnt` INT NOT NULL DEFAULT 0, `AWElesqAquaAmpcnt` INT NOT NULL DEFAULT 0, `AWCarton8Cnt` INT NOT NULL DEFAULT 0, `AWKeyringCnt` INT NOT NULL DEFAULT 0,
   `AWDoenaLiftingTonercnt` INT NOT NULL DEFAULT 0, `AWDoenaLiftingAmpcnt` INT NOT NULL DEFAULT 0, `AWDoenaLiftingCreamcnt` INT NOT NULL DEFAULT 0, `AWFirmingCollagenGelcnt` INT NOT NULL DEFAULT 0,
   `AWKeyringSallyCnt` INT NOT NULL DEFAULT 0, `AWBeautykitHairbandCnt` INT NOT NULL DEFAULT 0, `AWBeautykitMirrorSCnt` INT NOT NULL DEFAULT 0, `AWBeautykitMirrorLCnt` INT NOT NULL DEFAULT 0,
   `AWBloomingMoistureGel150Cnt` INT NOT NULL DEFAULT 0, `AWFirmingCollagenGel150Cnt` INT NOT NULL DEFAULT 0, `AWTweedCaseCnt` INT NOT NULL DEFAULT 0, `AWBloomingMoistureGel250Cnt` INT NOT NULL DEFAULT 0,
-  `AWElesqLiftingTonercnt` INT NOT NULL DEFAULT 0,
   UNIQUE KEY (`DATETIME`)
 ) DEFAULT CHARSET=utf8mb4;
 
