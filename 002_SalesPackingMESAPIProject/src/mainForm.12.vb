@@ -135,9 +135,9 @@ Partial Public Class mainForm
                 If txblaBro.Text.Replace(" ", "") <> "" Then
                     If txblaZeb.Text.Replace(" ", "") <> "" Then
                         If printerState() = True Then
-                            ' The printer name and the keyword are both lowercased, so case does
-                            ' not matter. Brother is tested
-                            ' first, so a name containing both keywords prints as Brother.
+                            ' The printer name and the keyword are both lowercased, so the keyword
+                            ' matches in any case. Brother is tested first, so a name containing
+                            ' both keywords prints as Brother.
                             If InStr(txbPrintName.Text.ToLower, txblaBro.Text.ToLower) > 0 Then 'brother 프린터 사용 명령어
                                 If brotherPrintPlay() = True Then
                                     Return True

@@ -107,7 +107,7 @@ Partial Public Class mainForm
                 Return -1
         End Select
 
-        ' ScanArray holds a row per column: its shots are fields 2 and 3 of column num (as in runShotFunc).
+        ' ScanArray is indexed (field, row): the shots of row num are fields 2 and 3, as in runShotFunc.
         If ScanArray(2, num) = o And ScanArray(3, num) = s Then
             runcount = runShotFunc(num, runcount)
         End If

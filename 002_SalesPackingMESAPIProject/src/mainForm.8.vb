@@ -557,8 +557,8 @@ Partial Public Class mainForm
                 For c As Double = 0 To apiArray(2, apiNum) - 1
                     ' apiSum is the number of "/" separators in the serials passed in and is fixed
                     ' before the loop. When c reaches it, only one serial is left and it is
-                    ' appended whole, so none is returned. If more serials are asked for than exist, Mid raises and
-                    ' "FAIL" is returned.
+                    ' appended whole, so none is returned. If more serials are asked for than
+                    ' exist, Mid raises and "FAIL" is returned.
                     If c = apiSum Then
                         If apiArray(6, apiNum) = String.Empty Then
                             apiArray(6, apiNum) = serStr

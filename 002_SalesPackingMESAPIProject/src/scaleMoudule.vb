@@ -119,7 +119,8 @@ Module scaleMoudule
                 Return "START"
 
             ElseIf Len(rxMessage) > 14 Then
-                ' Without SOH (or, below, ETX) InStr gives 0, which Mid does not take: the bytes are no frame.
+                ' Without SOH (or, below, ETX) InStr gives 0, which Mid does not take: such bytes
+                ' are no frame.
                 If InStr(rxMessage, Chr(&H1)) > 0 AndAlso Mid(rxMessage, (InStr(rxMessage, Chr(&H1))), 2) = Chr(&H1) & Chr(&H2) Then
                     ' Trims everything before SOH and after EOT, so MeasureScale checks the length
                     ' from SOH through EOT.

@@ -124,7 +124,8 @@ Public Class weightForm
                 End If
             Else
                 Dim scaleValue As String = Mid(scaleMoudule.MeasureScale(200), 2, weight.Length)
-                ' A timed-out or failed read ("TIMEOUT", "FAIL") has no number: Val gives 0 and the next tick reads again.
+                ' A timed-out or failed read ("TIMEOUT", "FAIL") has no number: Val gives 0, and
+                ' the next tick reads again.
                 If Val(scaleValue) > 5 Then
                     statusTimer.Enabled = False
                     lbWeight.BackColor = Color.Yellow
