@@ -50,7 +50,7 @@ Partial Class countForm
     Friend WithEvents pnBag As Panel
     Friend WithEvents txbBag As TextBox
     Friend WithEvents lbBag As Label
-    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents picbLogo As PictureBox
     Friend WithEvents pnMaxPurple As Panel
     Friend WithEvents txbMaxPurple As TextBox
     Friend WithEvents lbMaxPurple As Label

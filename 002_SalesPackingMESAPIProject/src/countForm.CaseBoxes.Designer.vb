@@ -1,7 +1,7 @@
 Partial Class countForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Label1 As Label
+    Friend WithEvents lbTitle As Label
     Friend WithEvents gbCount As GroupBox
     Friend WithEvents gbCase As GroupBox
     Friend WithEvents gbMaxCase As GroupBox
@@ -14,7 +14,7 @@ Partial Class countForm
     Friend WithEvents pnMaxBlack As Panel
     Friend WithEvents txbMaxBlack As TextBox
     Friend WithEvents lbMaxBlack As Label
-    Friend WithEvents Panel33 As Panel
+    Friend WithEvents pnMaxApr As Panel
     Friend WithEvents txbMaxApr As TextBox
     Friend WithEvents lbMaxApr As Label
     Friend WithEvents gbProCase As GroupBox

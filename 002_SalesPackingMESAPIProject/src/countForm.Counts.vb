@@ -154,7 +154,7 @@ Partial Public Class countForm
     ''' One empty handler serves several labels through its Handles list, so clicks on those labels
     ''' do nothing beyond the default behaviour.
     ''' </summary>
-    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles lbnightshot.Click, lbnewyearbag.Click
+    Private Sub lbnightshot_Click(sender As Object, e As EventArgs) Handles lbnightshot.Click, lbnewyearbag.Click
 
     End Sub
 
@@ -174,7 +174,7 @@ Partial Public Class countForm
 
     End Sub
 
-    Private Sub Label2_Click_1(sender As Object, e As EventArgs) Handles lbelicolltoner.Click
+    Private Sub lbelicolltoner_Click(sender As Object, e As EventArgs) Handles lbelicolltoner.Click
 
     End Sub
 
@@ -190,7 +190,7 @@ Partial Public Class countForm
     ''' A label removed from the form must also be taken out of this Handles list, or the class will
     ''' not compile.
     ''' </summary>
-    Private Sub Label2_Click_2(sender As Object, e As EventArgs) Handles lbgummy.Click, lbBeautyshopbag.Click, lbstickjelly.Click, lbbeltbag.Click, lbemsbelt.Click, lbdayshot2.Click, lbelixir.Click
+    Private Sub lbgummy_Click(sender As Object, e As EventArgs) Handles lbgummy.Click, lbBeautyshopbag.Click, lbstickjelly.Click, lbbeltbag.Click, lbemsbelt.Click, lbdayshot2.Click, lbelixir.Click
 
     End Sub
 

@@ -7,7 +7,7 @@ Partial Class countForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(countForm))
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lbTitle = New System.Windows.Forms.Label()
         Me.gbCount = New System.Windows.Forms.GroupBox()
         Me.gbCase = New System.Windows.Forms.GroupBox()
         Me.gbAlto = New System.Windows.Forms.GroupBox()
@@ -73,7 +73,7 @@ Partial Class countForm
         Me.pnMaxBlack = New System.Windows.Forms.Panel()
         Me.txbMaxBlack = New System.Windows.Forms.TextBox()
         Me.lbMaxBlack = New System.Windows.Forms.Label()
-        Me.Panel33 = New System.Windows.Forms.Panel()
+        Me.pnMaxApr = New System.Windows.Forms.Panel()
         Me.txbMaxApr = New System.Windows.Forms.TextBox()
         Me.lbMaxApr = New System.Windows.Forms.Label()
         Me.gbProCase = New System.Windows.Forms.GroupBox()
@@ -92,7 +92,7 @@ Partial Class countForm
         Me.pnProBeige = New System.Windows.Forms.Panel()
         Me.txbProBeige = New System.Windows.Forms.TextBox()
         Me.lbProBeige = New System.Windows.Forms.Label()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.picbLogo = New System.Windows.Forms.PictureBox()
         Me.gbBox = New System.Windows.Forms.GroupBox()
         Me.pnbox8 = New System.Windows.Forms.Panel()
         Me.txbbox8 = New System.Windows.Forms.TextBox()
@@ -362,14 +362,14 @@ Partial Class countForm
         Me.pncasemaxwoodi.SuspendLayout()
         Me.pnMaxMint.SuspendLayout()
         Me.pnMaxBlack.SuspendLayout()
-        Me.Panel33.SuspendLayout()
+        Me.pnMaxApr.SuspendLayout()
         Me.gbProCase.SuspendLayout()
         Me.pnSnakeBlack.SuspendLayout()
         Me.pnProPink.SuspendLayout()
         Me.pnProRed.SuspendLayout()
         Me.pnProBlack.SuspendLayout()
         Me.pnProBeige.SuspendLayout()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picbLogo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gbBox.SuspendLayout()
         Me.pnbox8.SuspendLayout()
         Me.pnbox6.SuspendLayout()
@@ -458,20 +458,20 @@ Partial Class countForm
         Me.pnMask5.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Label1
+        'lbTitle
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("함초롬바탕", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
-        Me.Label1.Location = New System.Drawing.Point(512, 9)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(183, 41)
-        Me.Label1.TabIndex = 1
-        Me.Label1.Text = "수량 카운트"
+        Me.lbTitle.AutoSize = True
+        Me.lbTitle.Font = New System.Drawing.Font("함초롬바탕", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.lbTitle.Location = New System.Drawing.Point(512, 9)
+        Me.lbTitle.Name = "lbTitle"
+        Me.lbTitle.Size = New System.Drawing.Size(183, 41)
+        Me.lbTitle.TabIndex = 1
+        Me.lbTitle.Text = "수량 카운트"
         '
         'gbCount
         '
         Me.gbCount.Controls.Add(Me.gbCase)
-        Me.gbCount.Controls.Add(Me.PictureBox1)
+        Me.gbCount.Controls.Add(Me.picbLogo)
         Me.gbCount.Location = New System.Drawing.Point(1, 44)
         Me.gbCount.Name = "gbCount"
         Me.gbCount.Size = New System.Drawing.Size(1690, 624)
@@ -588,7 +588,7 @@ Partial Class countForm
         Me.gbMaxCase.Controls.Add(Me.pncasemaxwoodi)
         Me.gbMaxCase.Controls.Add(Me.pnMaxMint)
         Me.gbMaxCase.Controls.Add(Me.pnMaxBlack)
-        Me.gbMaxCase.Controls.Add(Me.Panel33)
+        Me.gbMaxCase.Controls.Add(Me.pnMaxApr)
         Me.gbMaxCase.Font = New System.Drawing.Font("함초롬바탕", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
         Me.gbMaxCase.Location = New System.Drawing.Point(143, 30)
         Me.gbMaxCase.Name = "gbMaxCase"
@@ -1127,14 +1127,14 @@ Partial Class countForm
         Me.lbMaxBlack.TabIndex = 0
         Me.lbMaxBlack.Text = "블랙"
         '
-        'Panel33
+        'pnMaxApr
         '
-        Me.Panel33.Controls.Add(Me.txbMaxApr)
-        Me.Panel33.Controls.Add(Me.lbMaxApr)
-        Me.Panel33.Location = New System.Drawing.Point(9, 68)
-        Me.Panel33.Name = "Panel33"
-        Me.Panel33.Size = New System.Drawing.Size(105, 34)
-        Me.Panel33.TabIndex = 0
+        Me.pnMaxApr.Controls.Add(Me.txbMaxApr)
+        Me.pnMaxApr.Controls.Add(Me.lbMaxApr)
+        Me.pnMaxApr.Location = New System.Drawing.Point(9, 68)
+        Me.pnMaxApr.Name = "pnMaxApr"
+        Me.pnMaxApr.Size = New System.Drawing.Size(105, 34)
+        Me.pnMaxApr.TabIndex = 0
         '
         'txbMaxApr
         '
@@ -1316,15 +1316,15 @@ Partial Class countForm
         Me.lbProBeige.TabIndex = 0
         Me.lbProBeige.Text = "베이지"
         '
-        'PictureBox1
+        'picbLogo
         '
-        Me.PictureBox1.Image = Global.SalesPacking_MES_API_Project.My.Resources.Resources.logo
-        Me.PictureBox1.Location = New System.Drawing.Point(1335, 545)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(320, 73)
-        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        Me.PictureBox1.TabIndex = 5
-        Me.PictureBox1.TabStop = False
+        Me.picbLogo.Image = Global.SalesPacking_MES_API_Project.My.Resources.Resources.logo
+        Me.picbLogo.Location = New System.Drawing.Point(1335, 545)
+        Me.picbLogo.Name = "picbLogo"
+        Me.picbLogo.Size = New System.Drawing.Size(320, 73)
+        Me.picbLogo.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.picbLogo.TabIndex = 5
+        Me.picbLogo.TabStop = False
         '
         'gbBox
         '
@@ -3812,7 +3812,7 @@ Partial Class countForm
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1698, 675)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lbTitle)
         Me.Controls.Add(Me.gbBox)
         Me.Controls.Add(Me.gbEtc)
         Me.Controls.Add(Me.gbCDual)
@@ -3871,8 +3871,8 @@ Partial Class countForm
         Me.pnMaxMint.PerformLayout()
         Me.pnMaxBlack.ResumeLayout(False)
         Me.pnMaxBlack.PerformLayout()
-        Me.Panel33.ResumeLayout(False)
-        Me.Panel33.PerformLayout()
+        Me.pnMaxApr.ResumeLayout(False)
+        Me.pnMaxApr.PerformLayout()
         Me.gbProCase.ResumeLayout(False)
         Me.pnSnakeBlack.ResumeLayout(False)
         Me.pnSnakeBlack.PerformLayout()
@@ -3884,7 +3884,7 @@ Partial Class countForm
         Me.pnProBlack.PerformLayout()
         Me.pnProBeige.ResumeLayout(False)
         Me.pnProBeige.PerformLayout()
-        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picbLogo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.gbBox.ResumeLayout(False)
         Me.pnbox8.ResumeLayout(False)
         Me.pnbox8.PerformLayout()

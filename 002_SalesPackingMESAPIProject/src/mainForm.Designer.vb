@@ -108,7 +108,7 @@ Partial Class mainForm
         gbTimeStart = New GroupBox()
         lbTimeStart = New Label()
         pn_image = New Panel()
-        Button1 = New Button()
+        btnWeightTest = New Button()
         TextBox1 = New TextBox()
         picb_main = New PictureBox()
         pnBtn = New Panel()
@@ -305,7 +305,7 @@ Partial Class mainForm
         txbWeightMinus = New TextBox()
         lbWeightRg2 = New Label()
         lbWeightMinus = New Label()
-        gbWeigth = New GroupBox()
+        gbWeight = New GroupBox()
         Panel1 = New Panel()
         rdbWeightQW = New RadioButton()
         rdbWeightCAS = New RadioButton()
@@ -426,7 +426,7 @@ Partial Class mainForm
         gpbConfig.SuspendLayout()
         gbSerial.SuspendLayout()
         gbWeightRg.SuspendLayout()
-        gbWeigth.SuspendLayout()
+        gbWeight.SuspendLayout()
         Panel1.SuspendLayout()
         gbDBNew.SuspendLayout()
         SuspendLayout()
@@ -1662,7 +1662,7 @@ Partial Class mainForm
         ' pn_image
         ' 
         pn_image.BackColor = Color.FromArgb(CByte(224), CByte(224), CByte(224))
-        pn_image.Controls.Add(Button1)
+        pn_image.Controls.Add(btnWeightTest)
         pn_image.Controls.Add(TextBox1)
         pn_image.Controls.Add(picb_main)
         pn_image.Location = New Point(549, 488)
@@ -1671,16 +1671,16 @@ Partial Class mainForm
         pn_image.Size = New Size(531, 456)
         pn_image.TabIndex = 86
         ' 
-        ' Button1
+        ' btnWeightTest
         ' 
-        Button1.Location = New Point(379, 322)
-        Button1.Margin = New Padding(3, 4, 3, 4)
-        Button1.Name = "Button1"
-        Button1.Size = New Size(91, 61)
-        Button1.TabIndex = 3
-        Button1.Text = "Button1"
-        Button1.UseVisualStyleBackColor = True
-        Button1.Visible = False
+        btnWeightTest.Location = New Point(379, 322)
+        btnWeightTest.Margin = New Padding(3, 4, 3, 4)
+        btnWeightTest.Name = "btnWeightTest"
+        btnWeightTest.Size = New Size(91, 61)
+        btnWeightTest.TabIndex = 3
+        btnWeightTest.Text = "Button1"
+        btnWeightTest.UseVisualStyleBackColor = True
+        btnWeightTest.Visible = False
         ' 
         ' TextBox1
         ' 
@@ -2133,7 +2133,7 @@ Partial Class mainForm
         pnOption.Controls.Add(gpbConfig)
         pnOption.Controls.Add(gbSerial)
         pnOption.Controls.Add(gbWeightRg)
-        pnOption.Controls.Add(gbWeigth)
+        pnOption.Controls.Add(gbWeight)
         pnOption.Controls.Add(gbDBNew)
         pnOption.Location = New Point(2194, 0)
         pnOption.Margin = New Padding(3, 4, 3, 4)
@@ -3827,21 +3827,21 @@ Partial Class mainForm
         lbWeightMinus.TabIndex = 92
         lbWeightMinus.Text = "-"
         ' 
-        ' gbWeigth
+        ' gbWeight
         ' 
-        gbWeigth.BackColor = Color.Silver
-        gbWeigth.Controls.Add(Panel1)
-        gbWeigth.Controls.Add(ckbWeight)
-        gbWeigth.Font = New Font("함초롬바탕", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
-        gbWeigth.ForeColor = Color.Black
-        gbWeigth.Location = New Point(387, 6)
-        gbWeigth.Margin = New Padding(3, 4, 3, 4)
-        gbWeigth.Name = "gbWeigth"
-        gbWeigth.Padding = New Padding(3, 4, 3, 4)
-        gbWeigth.Size = New Size(506, 92)
-        gbWeigth.TabIndex = 93
-        gbWeigth.TabStop = False
-        gbWeigth.Text = "저울 설정"
+        gbWeight.BackColor = Color.Silver
+        gbWeight.Controls.Add(Panel1)
+        gbWeight.Controls.Add(ckbWeight)
+        gbWeight.Font = New Font("함초롬바탕", 12F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
+        gbWeight.ForeColor = Color.Black
+        gbWeight.Location = New Point(387, 6)
+        gbWeight.Margin = New Padding(3, 4, 3, 4)
+        gbWeight.Name = "gbWeight"
+        gbWeight.Padding = New Padding(3, 4, 3, 4)
+        gbWeight.Size = New Size(506, 92)
+        gbWeight.TabIndex = 93
+        gbWeight.TabStop = False
+        gbWeight.Text = "저울 설정"
         ' 
         ' Panel1
         ' 
@@ -4156,8 +4156,8 @@ Partial Class mainForm
         gbSerial.PerformLayout()
         gbWeightRg.ResumeLayout(False)
         gbWeightRg.PerformLayout()
-        gbWeigth.ResumeLayout(False)
-        gbWeigth.PerformLayout()
+        gbWeight.ResumeLayout(False)
+        gbWeight.PerformLayout()
         Panel1.ResumeLayout(False)
         Panel1.PerformLayout()
         gbDBNew.ResumeLayout(False)

@@ -18,7 +18,7 @@ Partial Public Class mainForm
         id
         itemcount
         regDate
-        accuount
+        account
         code
         name
         orderDetail

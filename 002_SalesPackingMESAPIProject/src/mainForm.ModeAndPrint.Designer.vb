@@ -3,7 +3,7 @@ Partial Class mainForm
 
     Friend WithEvents gbInv As GroupBox
     Friend WithEvents ckbInv As CheckBox
-    Friend WithEvents Button1 As Button
+    Friend WithEvents btnWeightTest As Button
     Friend WithEvents gbMode As GroupBox
     Friend WithEvents rdbMode2 As RadioButton
     Friend WithEvents rdbMode1 As RadioButton

@@ -6,7 +6,7 @@ Partial Class mainForm
     Friend WithEvents lbMnt As Label
     Friend WithEvents TextBox1 As TextBox
     Friend WithEvents gbWeightRg As GroupBox
-    Friend WithEvents gbWeigth As GroupBox
+    Friend WithEvents gbWeight As GroupBox
     Friend WithEvents ckbWeight As CheckBox
     Friend WithEvents gbPacking As GroupBox
     Friend WithEvents cboPacking As ComboBox

@@ -645,7 +645,7 @@ Partial Public Class mainForm
         pnOption.Visible = True
 
     End Sub
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnWeightTest_Click(sender As Object, e As EventArgs) Handles btnWeightTest.Click
         weightSum = 50
         weightForm.ShowDialog()
 

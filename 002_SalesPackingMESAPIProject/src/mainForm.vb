@@ -21,7 +21,7 @@ Partial Public Class mainForm
 
 #Region "Program"
 
-#Region "packing_event_Contorl"
+#Region "packing_event_Control"
 
     Private orderCode As String
     Public invoiceCode As String

@@ -1,7 +1,7 @@
 Imports System.Net
 Imports System.IO
 
-Module mesAPIMoudule
+Module mesAPIModule
     Private apiURL As String = System.Configuration.ConfigurationManager.AppSettings("MesApiUrl")
     Public userAccess As String
     Public useUserID As String

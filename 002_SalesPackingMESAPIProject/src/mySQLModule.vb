@@ -2,9 +2,9 @@ Module mySQLModule
 
     ReadOnly LocalHostIP As String = System.Configuration.ConfigurationManager.AppSettings("MySqlServer")
     Const UserName As String = "root"
-    Const UserPasswrod As String = "YOUR_PASSWORD"
+    Const UserPassword As String = "YOUR_PASSWORD"
     Dim DataBaseName As String = "OrderTestDB"
-    Dim Conn As String = "Server=" & LocalHostIP & ";DataBase=" & DataBaseName & ";user=" & UserName & ";password=" & UserPasswrod & ";"
+    Dim Conn As String = "Server=" & LocalHostIP & ";DataBase=" & DataBaseName & ";user=" & UserName & ";password=" & UserPassword & ";"
 
     ''' <summary>
     ''' One connection and one command object serve every call in this module, so calls must run one
@@ -96,7 +96,7 @@ Module mySQLModule
 
         Try
             Dim datacount As ULong
-            Dim Fieldtline As Boolean = True
+            Dim firstRow As Boolean = True
             Dim elementsCnt As Integer
             Dim fieldsCnt As Integer
             Dim datatype As String
@@ -111,12 +111,12 @@ Module mySQLModule
             fieldsCnt = sqlData.FieldCount
 
             While sqlData.Read()
-                If (Fieldtline) Then
+                If (firstRow) Then
                     ' The first row sizes the array to one row. Each later row grows it by
                     ' fieldsCnt and keeps the earlier values. Example: with 4 fields, the upper
                     ' bound goes 3, 7, 11.
                     ReDim sqlDataQuery(fieldsCnt - 1)
-                    Fieldtline = False
+                    firstRow = False
                 Else
                     ReDim Preserve sqlDataQuery(UBound(sqlDataQuery) + fieldsCnt)
                 End If

@@ -42,7 +42,7 @@ Module postgreSQLModule
 
         Try
             Dim datacount As ULong
-            Dim Fieldtline As Boolean = True
+            Dim firstRow As Boolean = True
             Dim elementsCnt As Integer
             Dim fieldsCnt As Integer
             Dim datatype As String
@@ -60,9 +60,9 @@ Module postgreSQLModule
             fieldsCnt = CInt(sqlData.FieldCount)
 
             While sqlData.Read()
-                If (Fieldtline) Then
+                If (firstRow) Then
                     ReDim pgDataQuery(fieldsCnt - 1)
-                    Fieldtline = False
+                    firstRow = False
                 Else
                     ReDim Preserve pgDataQuery(UBound(pgDataQuery) + fieldsCnt)
                 End If

@@ -1,7 +1,7 @@
-Module scaleMoudule
+Module scaleModule
 
     Public rxMessage As String
-    Public pasingdata As String
+    Public parsingData As String
     ' The same milliseconds-since-start figure as kernel32's GetTickCount.
     Public Function GetTickCount() As Int32
         Return Environment.TickCount
@@ -20,7 +20,7 @@ Module scaleMoudule
 
         Dim currentTime As Long
         Dim startTime As Long
-        Dim pasingdata As String
+        Dim parsingData As String
         Dim MeasData As String = ""
         Dim tempData As String = ""
         Dim tempData_ As Double
@@ -53,27 +53,27 @@ Module scaleMoudule
                     If Len(rxMessage) = 15 Then 'Fixed digit 
 
                         WaitGo = Mid(rxMessage, 3, 1)
-                        pasingdata = Mid(rxMessage, 5, 6)
+                        parsingData = Mid(rxMessage, 5, 6)
 
                         ' Removes one leading space per pass. The bound is fixed on entry, so
                         ' every leading space is removed.
-                        For i = 1 To Len(pasingdata)
-                            If Mid(pasingdata, 1, 1) = " " Then pasingdata = Mid(pasingdata, 2, Len(pasingdata) - 1)
+                        For i = 1 To Len(parsingData)
+                            If Mid(parsingData, 1, 1) = " " Then parsingData = Mid(parsingData, 2, Len(parsingData) - 1)
                         Next
 
-                        Return WaitGo + pasingdata.ToString
+                        Return WaitGo + parsingData.ToString
 
                     ElseIf Len(rxMessage) = 16 Then 'Multi Digit
 
                         WaitGo = Mid(rxMessage, 3, 1)
-                        pasingdata = Mid(rxMessage, 5, 7)
+                        parsingData = Mid(rxMessage, 5, 7)
 
-                        For i = 1 To Len(pasingdata)
-                            If Mid(pasingdata, 1, 1) = " " Then pasingdata = Mid(pasingdata, 2, Len(pasingdata) - 1)
+                        For i = 1 To Len(parsingData)
+                            If Mid(parsingData, 1, 1) = " " Then parsingData = Mid(parsingData, 2, Len(parsingData) - 1)
                         Next
 
                         ' This frame carries the weight in tenths. Example: "   1234" gives 123.4.
-                        tempData_ = Val(pasingdata) / 10
+                        tempData_ = Val(parsingData) / 10
 
                         Return WaitGo + tempData_.ToString
 

@@ -123,7 +123,7 @@ Public Class weightForm
                     End If
                 End If
             Else
-                Dim scaleValue As String = Mid(scaleMoudule.MeasureScale(200), 2, weight.Length)
+                Dim scaleValue As String = Mid(scaleModule.MeasureScale(200), 2, weight.Length)
                 ' A timed-out or failed read ("TIMEOUT", "FAIL") has no number: Val gives 0, and
                 ' the next tick reads again.
                 If Val(scaleValue) > 5 Then
@@ -258,7 +258,7 @@ Public Class weightForm
                         ZeroTimer.Enabled = True
                     End If
                 Else
-                    Dim scaleValue As String = Mid(scaleMoudule.MeasureScale(200), 2, weight.Length)
+                    Dim scaleValue As String = Mid(scaleModule.MeasureScale(200), 2, weight.Length)
                     If scaleValue = 0 Then
                         statusTimer.Enabled = True
                         playTimer.Enabled = True
@@ -323,9 +323,9 @@ Public Class weightForm
                 Dim tryCnt As Integer = 0
                 Do While True
                     tryCnt += 1
-                    If tryCnt > scaleMoudule.RetryCnt Then Return False
+                    If tryCnt > scaleModule.RetryCnt Then Return False
                     For i As Integer = 0 To 1
-                        Me.weight(i) = scaleMoudule.MeasureScale(200)
+                        Me.weight(i) = scaleModule.MeasureScale(200)
                         If Mid(Me.weight(i), 1, 1) = "U" Then
                             Exit For
                         ElseIf Mid(Me.weight(i), 1, 1) = "S" Then
