@@ -171,8 +171,7 @@ Partial Public Class mainForm
         If loginForm.loginUse = False Then
             ' On OK, stateFormSetting runs only outside mode 2, and API use is turned on.
             loginForm.loginMode = True
-            Dim result As DialogResult = loginForm.ShowDialog()
-            If result = DialogResult.OK Then
+            If loginForm.ShowDialog() = DialogResult.OK Then
                 If rdbMode2.Checked = False Then
                     stateFormSetting()
                 End If
@@ -330,9 +329,8 @@ Partial Public Class mainForm
     End Sub
     Private Sub packingReset()
         playCode = packKey
-        Dim result As Boolean = packingRun()
         ' packingRun reports failure with False, the opposite of ListSetting and openSerial.
-        If result = False Then
+        If packingRun() = False Then
             txbResult.BackColor = Color.Red
             txbResult.Text = "처리실패"
         End If
@@ -347,9 +345,7 @@ Partial Public Class mainForm
         Call cartClear()
     End Sub
     Private Sub btnMore_Click(sender As Object, e As EventArgs) Handles btnMore.Click
-        Dim loadResult As Boolean = loadLocalFile()
-
-        If loadResult = True Then
+        If loadLocalFile() = True Then
             countForm.ShowDialog()
         End If
 
@@ -481,9 +477,7 @@ Partial Public Class mainForm
         Else 'Close.
             '변경점판단 textbox
             If textChange = True Or ckbChange = True Or printChange = True Then
-                Dim result As Integer = MsgBox("변경된 정보가 존재합니다. 저장하시겠습니까?", vbCritical + vbQuestion + vbOKCancel)
-
-                If result = MsgBoxResult.Ok Then
+                If MsgBox("변경된 정보가 존재합니다. 저장하시겠습니까?", vbCritical + vbQuestion + vbOKCancel) = MsgBoxResult.Ok Then
                     ' Only files 0 to 3 are saved here, and the count backup (4) is left as it is.
                     For i As Integer = 0 To 3
                         Call saveConfig(i)

@@ -129,7 +129,6 @@ Partial Public Class mainForm
                 txbArrayList(x, 0).BackColor = Color.Green
                 txbArrayList(x, 1).BackColor = Color.Green
                 txbArrayList(x, 2).BackColor = Color.Green
-                prodArray(7, x) = prodArray(7, x)
             End If
         Next
 

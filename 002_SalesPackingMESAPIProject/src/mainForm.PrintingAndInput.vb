@@ -263,8 +263,7 @@ Partial Public Class mainForm
             Dim printCode As String = zebraPrintCode(printSerial(i))
             ' Raw ZPL goes straight to the spooler. The loop stops at the first failure, and
             ' labels sent before it have already printed.
-            Dim sendResult As Boolean = zebraPrinterClass.SendStringToPrinter(txbPrintName.Text, printCode)
-            If sendResult = False Then
+            If zebraPrinterClass.SendStringToPrinter(txbPrintName.Text, printCode) = False Then
                 errorOut("인쇄오류")
                 errorGen("제브라 프린터 사용중 오류가 발생하였습니다.")
                 Return False

@@ -366,7 +366,7 @@ autoPass:
         ' returns False.
         If Not prodArray.GetLength(1) > 0 Then Return True
         For k = 0 To prodArray.GetLength(1) - 1
-            prodArray(5, k) = CStr(0)
+            prodArray(5, k) = "0"
             prodArray(6, k) = String.Empty
         Next
 
@@ -442,7 +442,7 @@ autoPass:
                     ' In weight mode every box is checked fresh, so recognised counts are zeroed
                     ' before each product scan.
                     For i As Integer = 0 To prodArray.GetLength(1) - 1
-                        prodArray(5, i) = CStr(0)
+                        prodArray(5, i) = "0"
                         txbColorReset(i, txbArrayList(i, 0)) : txbColorReset(i, txbArrayList(i, 1))
 
                         txbArrayList(i, 2).Text = prodArray(5, i)
@@ -478,7 +478,7 @@ autoPass:
                         If ckbPrinter.Checked Then ReDim printSerial(0)
 
                         For i As Integer = 0 To prodArray.GetLength(1) - 1
-                            prodArray(5, i) = CStr(0) : prodArray(6, i) = String.Empty
+                            prodArray(5, i) = "0" : prodArray(6, i) = String.Empty
                             txbColorReset(i, txbArrayList(i, 0)) : txbColorReset(i, txbArrayList(i, 1))
 
 
@@ -653,7 +653,7 @@ autoPass:
                 Dim diffsec As Integer = CInt(UseTime.TotalSeconds)
                 diffsec = CInt(diffsec / WorkCount)
 
-                AverageUpdate(TimeSpan.FromSeconds(CDbl(diffsec)))
+                AverageUpdate(TimeSpan.FromSeconds(diffsec))
 
                 If rdbAuto2.Checked Then
                     For i As Integer = 0 To txbArrayList.GetLength(0) - 1
@@ -805,7 +805,7 @@ autoPass:
                         End Select
                         cntData += 1
                     Next
-                    prodArray(5, j) = CStr(0)   '인식수량 초기화
+                    prodArray(5, j) = "0"   '인식수량 초기화
                     prodArray(6, j) = Nothing
 
                     ' The quantity string is converted implicitly and added to the slip's target

@@ -17,8 +17,7 @@ Module mesAPIModule
                 streamWriter.Close()
                 Using httpResponse As HttpWebResponse = httpWebRequest.GetResponse()
                     Using streamReader As New StreamReader(httpResponse.GetResponseStream())
-                        Dim result As String = streamReader.ReadToEnd()
-                        Return result
+                        Return streamReader.ReadToEnd()
                     End Using
                 End Using
             End Using
@@ -59,8 +58,7 @@ Module mesAPIModule
                 streamWriter.Close()
                 Using httpResponse As HttpWebResponse = httpWebRequest.GetResponse()
                     Using streamReader As New StreamReader(httpResponse.GetResponseStream())
-                        Dim result As String = streamReader.ReadToEnd()
-                        Return result
+                        Return streamReader.ReadToEnd()
                     End Using
                 End Using
             End Using

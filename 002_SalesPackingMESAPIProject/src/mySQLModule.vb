@@ -144,7 +144,7 @@ Module mySQLModule
         Catch ex As Exception
             MsgBox(Err.Description)
             If sqlCon.State = ConnectionState.Open Then sqlCon.Close()
-            Return CInt(0)
+            Return 0
         End Try
     End Function
 

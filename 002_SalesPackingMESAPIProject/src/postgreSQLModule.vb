@@ -50,14 +50,14 @@ Module postgreSQLModule
 
             If pgDBOpen() Then
                 MsgBox("DB 연결을 진행할 수 없습니다.", MsgBoxStyle.Critical)
-                Return CInt(0)
+                Return 0
             End If
 
             sqlCmd.CommandText = cmdStr
             sqlCmd.Connection = pgSqlCon
             sqlData = sqlCmd.ExecuteReader(CommandBehavior.Default)
 
-            fieldsCnt = CInt(sqlData.FieldCount)
+            fieldsCnt = sqlData.FieldCount
 
             While sqlData.Read()
                 If (firstRow) Then
@@ -89,7 +89,7 @@ Module postgreSQLModule
             ' is in pgDataQuery.
             If pgDBClose() Then
                 MsgBox("DB 연결 종료를 진행할 수 없습니다.", MsgBoxStyle.Critical)
-                Return CInt(0)
+                Return 0
             End If
 
             Return CInt(datacount)
@@ -97,7 +97,7 @@ Module postgreSQLModule
         Catch ex As Exception
             MsgBox(Err.Description)
             If pgSqlCon.State = ConnectionState.Open Then pgSqlCon.Close()
-            Return CInt(0)
+            Return 0
         End Try
 
     End Function

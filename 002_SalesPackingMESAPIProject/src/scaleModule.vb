@@ -23,7 +23,6 @@ Module scaleModule
         Dim parsingData As String
         Dim MeasData As String = ""
         Dim tempData As String = ""
-        Dim tempData_ As Double
         Dim tryCnt As Integer = 1
 
         Do
@@ -61,7 +60,7 @@ Module scaleModule
                             If Mid(parsingData, 1, 1) = " " Then parsingData = Mid(parsingData, 2, Len(parsingData) - 1)
                         Next
 
-                        Return WaitGo + parsingData.ToString
+                        Return WaitGo + parsingData
 
                     ElseIf Len(rxMessage) = 16 Then 'Multi Digit
 
@@ -73,9 +72,7 @@ Module scaleModule
                         Next
 
                         ' This frame carries the weight in tenths. Example: "   1234" gives 123.4.
-                        tempData_ = Val(parsingData) / 10
-
-                        Return WaitGo + tempData_.ToString
+                        Return WaitGo + (Val(parsingData) / 10).ToString
 
                     Else
                         Exit Do
