@@ -83,21 +83,21 @@ Public Class invForm
                 mainForm.errorGen("올바른 송장 번호가 아닙니다. 번호를 확인하여 주십시오.")
                 Exit Sub
             Else
-                If (InStr(txbInv.Text, mainForm.codeState(0)) > 0) Or InStr(txbInv.Text, mainForm.codeState(1)) Then
+                If (InStr(txbInv.Text, mainForm.codeState(mainForm.codeStateList.ERP)) > 0) Or InStr(txbInv.Text, mainForm.codeState(mainForm.codeStateList.MES)) Then
                     mainForm.errorGen("전표번호를 입력할 수 없습니다. 번호를 확인하여 주십시오.")
 
                     Exit Sub
                 Else
                     ' Also rejects input that is part of a slip code, not only input containing
                     ' one.
-                    If (InStr(mainForm.codeState(0), txbInv.Text) > 0) Or InStr(mainForm.codeState(1), txbInv.Text) Then
+                    If (InStr(mainForm.codeState(mainForm.codeStateList.ERP), txbInv.Text) > 0) Or InStr(mainForm.codeState(mainForm.codeStateList.MES), txbInv.Text) Then
                         mainForm.errorGen("전표 번호는 입력할 수 없습니다. 번호를 확인하여 주십시오.")
                         Exit Sub
                     Else
                         ' Row 6 of prodArray is checked in every column; input found inside any
                         ' entry is refused.
                         For i As Integer = 0 To mainForm.prodArray.GetLength(1) - 1
-                            If (InStr(mainForm.prodArray(6, i), txbInv.Text) > 0) Then
+                            If (InStr(mainForm.prodArray(mainForm.itemCode.serialNum, i), txbInv.Text) > 0) Then
                                 mainForm.errorGen("시리얼 번호는 입력할 수 없습니다. 번호를 확인하여 주십시오.")
                                 Exit Sub
                             End If

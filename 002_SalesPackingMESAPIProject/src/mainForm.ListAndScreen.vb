@@ -51,7 +51,7 @@ Partial Public Class mainForm
                             ' The top moves down only at column 0, so the three boxes of a row
                             ' share one top: 50 high plus a 10 gap, so row 2 starts at 5 + 2 × 60
                             ' = 125.
-                            txbTopPoint += (50 + 10)
+                            txbTopPoint += (prodInfoHeight + locplus)
                         End If
                     End If
 
@@ -62,7 +62,7 @@ Partial Public Class mainForm
                     txbArrayList(i, j) = txbCreate
 
                     txbCreate.Font = New System.Drawing.Font("한컴 고딕", 28, System.Drawing.FontStyle.Bold)
-                    txbCreate.Size = New System.Drawing.Size(prodInfoWidth(j), 50)
+                    txbCreate.Size = New System.Drawing.Size(prodInfoWidth(j), prodInfoHeight)
                     txbCreate.Location = New System.Drawing.Point(prodInfoRow(j), txbTopPoint)
                     'UI생성.
                     If j = 0 Or j = 1 Then
@@ -124,7 +124,7 @@ Partial Public Class mainForm
                     ' setCodeSort, since InStr returns a 1-based position or 0 when there is no
                     ' match.
                     If j = 7 Then
-                        If InStr(prodArray(0, i), setCodeSort) > 0 Then
+                        If InStr(prodArray(itemCode.code, i), setCodeSort) > 0 Then
                             apiArray(j, i) = 1
                         End If
                     End If
@@ -196,27 +196,27 @@ Partial Public Class mainForm
     Private Sub varDataSetting()
         '인덱스 변수 설정
 
-        codeState(0) = txbIdenERP.Text
-        codeState(1) = txbIdenMES.Text
+        codeState(codeStateList.ERP) = txbIdenERP.Text
+        codeState(codeStateList.MES) = txbIdenMES.Text
         '코드변수 설정
-        apiCommand(0) = "data"
-        apiCommand(1) = "rows"
-        apiCommand(2) = "id"
-        apiCommand(3) = "expectedOutCount"
-        apiCommand(4) = "createdAt"
-        apiCommand(5) = "Partner"
-        apiCommand(6) = "code"
-        apiCommand(7) = "name"
-        apiCommand(8) = "OrderDetail"
-        apiCommand(9) = "OrderSheet"
-        apiCommand(10) = "customerId"
-        apiCommand(11) = "receiverName"
-        apiCommand(12) = "receiverPhoneNumber"
-        apiCommand(13) = "receiverZipCode"
-        apiCommand(15) = "description"
-        apiCommand(14) = "receiverAddress"
-        apiCommand(16) = "Item"
-        apiCommand(17) = "state"
+        apiCommand(parsingCode.data) = "data"
+        apiCommand(parsingCode.row) = "rows"
+        apiCommand(parsingCode.id) = "id"
+        apiCommand(parsingCode.itemcount) = "expectedOutCount"
+        apiCommand(parsingCode.regDate) = "createdAt"
+        apiCommand(parsingCode.account) = "Partner"
+        apiCommand(parsingCode.code) = "code"
+        apiCommand(parsingCode.name) = "name"
+        apiCommand(parsingCode.orderDetail) = "OrderDetail"
+        apiCommand(parsingCode.orderSheet) = "OrderSheet"
+        apiCommand(parsingCode.ordererCode) = "customerId"
+        apiCommand(parsingCode.ordererName) = "receiverName"
+        apiCommand(parsingCode.phone) = "receiverPhoneNumber"
+        apiCommand(parsingCode.zip) = "receiverZipCode"
+        apiCommand(parsingCode.refer) = "description"
+        apiCommand(parsingCode.address) = "receiverAddress"
+        apiCommand(parsingCode.item) = "Item"
+        apiCommand(parsingCode.state) = "state"
 
         itemCommand(0) = "code"
         itemCommand(1) = "name"
@@ -231,38 +231,38 @@ Partial Public Class mainForm
         prodInfoWidth(0) = 710
         prodInfoWidth(1) = 110
         prodInfoWidth(2) = 110
-        prodInfoRow(0) = 5
+        prodInfoRow(0) = prodInfoStartCol
         prodInfoRow(1) = 718
         prodInfoRow(2) = 828
 
         ' These indexes are the saveType values of saveConfig and give the file names, such as 1 →
         ' ComportConfig.ini.
-        saveCommand(1) = "ComportConfig"
-        saveCommand(0) = "CheckConfig"
-        saveCommand(2) = "DivideConfig"
-        saveCommand(3) = "PrintConfig"
-        saveCommand(4) = "CountBackUp"
+        saveCommand(saveList.comport) = "ComportConfig"
+        saveCommand(saveList.ckbData) = "CheckConfig"
+        saveCommand(saveList.divideCode) = "DivideConfig"
+        saveCommand(saveList.print) = "PrintConfig"
+        saveCommand(saveList.lastCount) = "CountBackUp"
 
         'Config 제어명령 설정
-        optionCkb(0) = ckbWeight
-        optionCkb(1) = chbUseBarcode
-        optionCkb(2) = ckbPrinter
-        optionCkb(3) = ckbAPIuse
+        optionCkb(optionCkbList.weight) = ckbWeight
+        optionCkb(optionCkbList.barcode) = chbUseBarcode
+        optionCkb(optionCkbList.printer) = ckbPrinter
+        optionCkb(optionCkbList.api) = ckbAPIuse
 
         ' The order of optionTxb matches the field order that saveConfig writes for case 2.
-        optionTxb(0) = txbPCNum
-        optionTxb(1) = txbIdenERP
-        optionTxb(2) = txbIdenMES
-        optionTxb(3) = txbWeightPlus
-        optionTxb(4) = txbWeightMinus
-        optionTxb(5) = txbAutoCount
+        optionTxb(optionTxbList.comCode) = txbPCNum
+        optionTxb(optionTxbList.erpCode) = txbIdenERP
+        optionTxb(optionTxbList.mesCode) = txbIdenMES
+        optionTxb(optionTxbList.weightPlus) = txbWeightPlus
+        optionTxb(optionTxbList.weightMinus) = txbWeightMinus
+        optionTxb(optionTxbList.autoCount) = txbAutoCount
 
-        optionprint(0) = txbPrintName
-        optionprint(1) = txblabelAd
-        optionprint(2) = txbBarValue
-        optionprint(3) = txbtxtValue
-        optionprint(4) = txblaBro
-        optionprint(5) = txblaZeb
+        optionprint(printTxbList.name) = txbPrintName
+        optionprint(printTxbList.label) = txblabelAd
+        optionprint(printTxbList.barcode) = txbBarValue
+        optionprint(printTxbList.text) = txbtxtValue
+        optionprint(printTxbList.labro) = txblaBro
+        optionprint(printTxbList.lazeb) = txblaZeb
 
         mySQLAddress.countDBCommand()
     End Sub
@@ -355,19 +355,19 @@ Partial Public Class mainForm
     Private Sub countOut()
         ' prodComCount indexes alternate between Pro and Lux: 1/2 for set, 3/4 for face, 5/6 for
         ' eye and 7/8 for body.
-        txbCount.Text = mySQLAddress.prodComCount(0)
-        txbProSet.Text = mySQLAddress.prodComCount(1)
-        txbProFace.Text = mySQLAddress.prodComCount(3)
-        txbProEye.Text = mySQLAddress.prodComCount(5)
-        txbProBody.Text = mySQLAddress.prodComCount(7)
-        txbLuxSet.Text = mySQLAddress.prodComCount(2)
-        txbLuxFace.Text = mySQLAddress.prodComCount(4)
-        txbLuxEye.Text = mySQLAddress.prodComCount(6)
-        txbLuxBody.Text = mySQLAddress.prodComCount(8)
-        txbMAX.Text = mySQLAddress.prodComCount(9)
+        txbCount.Text = mySQLAddress.prodComCount(prodDB.packingCount)
+        txbProSet.Text = mySQLAddress.prodComCount(prodDB.proset)
+        txbProFace.Text = mySQLAddress.prodComCount(prodDB.proface)
+        txbProEye.Text = mySQLAddress.prodComCount(prodDB.proeye)
+        txbProBody.Text = mySQLAddress.prodComCount(prodDB.probody)
+        txbLuxSet.Text = mySQLAddress.prodComCount(prodDB.luxset)
+        txbLuxFace.Text = mySQLAddress.prodComCount(prodDB.luxface)
+        txbLuxEye.Text = mySQLAddress.prodComCount(prodDB.luxeye)
+        txbLuxBody.Text = mySQLAddress.prodComCount(prodDB.luxbody)
+        txbMAX.Text = mySQLAddress.prodComCount(prodDB.maximum)
 
-        txbGel.Text = mySQLAddress.comComCount(3)
-        txbAmp.Text = mySQLAddress.comComCount(5)
+        txbGel.Text = mySQLAddress.comComCount(comDB.gel)
+        txbAmp.Text = mySQLAddress.comComCount(comDB.ample)
     End Sub
 
     Private Sub cartClear()
@@ -558,7 +558,7 @@ Partial Public Class mainForm
 
             cmdSerial.Text = "스캔"
 
-            Call saveConfig(1)
+            Call saveConfig(saveList.comport)
 
         End If
     End Sub
@@ -745,7 +745,7 @@ Partial Public Class mainForm
 
                 Case 0 'checkbox
                     ' Each Boolean is written as True or False, as in "True^False^True^False".
-                    tempStr = optionCkb(0).Checked & "^" & optionCkb(1).Checked & "^" & optionCkb(2).Checked & "^" & optionCkb(3).Checked
+                    tempStr = optionCkb(optionCkbList.weight).Checked & "^" & optionCkb(optionCkbList.barcode).Checked & "^" & optionCkb(optionCkbList.printer).Checked & "^" & optionCkb(optionCkbList.api).Checked
                 Case 2 'textbox convert
                     tempStr = txbPCNum.Text & "^" & txbIdenERP.Text & "^" & txbIdenMES.Text & "^" & txbWeightPlus.Text & "^" & txbWeightMinus.Text & "^" & txbAutoCount.Text
                 Case 3 'printerConfig

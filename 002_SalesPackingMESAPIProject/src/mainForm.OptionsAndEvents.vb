@@ -51,14 +51,14 @@ Partial Public Class mainForm
                             End If
                             ' This reads the control's state after loading, so a file with fewer
                             ' than four fields leaves the previous state in effect.
-                            If optionCkb(3).Checked Then
+                            If optionCkb(optionCkbList.api).Checked Then
                                 gbMesDb.Enabled = True
                             Else
                                 gbMesDb.Enabled = False
                             End If
 
                             'weightsetting
-                            If Not optionCkb(0).Checked Then
+                            If Not optionCkb(optionCkbList.weight).Checked Then
                                 rdbWeightAuto.Checked = False
                                 rdbWeightCAS.Checked = False
                                 rdbWeightQW.Checked = False
@@ -554,7 +554,7 @@ Partial Public Class mainForm
         ' In rdbMode2 this button reloads the saved count instead of switching screens (see its
         ' "수량 불러오기" text in modeSetting).
         If rdbMode2.Checked Then
-            loadConfig(4)
+            loadConfig(saveList.lastCount)
         Else
             If modeSwitch = False Then
                 packFormSetting()

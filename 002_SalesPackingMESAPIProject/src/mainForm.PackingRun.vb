@@ -122,10 +122,10 @@ Partial Public Class mainForm
         ' The second dimension indexes items and the first indexes fields. Row 7 = 1 marks an item
         ' as complete: row 5 takes the target from row 2, which is also added to tgtFullCount.
         For x = 0 To prodArray.GetLength(1) - 1
-            If prodArray(7, x) = 1 Then
-                prodArray(5, x) = prodArray(2, x)
-                tgtFullCount += prodArray(2, x)
-                txbArrayList(x, 2).Text = prodArray(5, x)
+            If prodArray(itemCode.type, x) = 1 Then
+                prodArray(itemCode.chkCount, x) = prodArray(itemCode.count, x)
+                tgtFullCount += prodArray(itemCode.count, x)
+                txbArrayList(x, 2).Text = prodArray(itemCode.chkCount, x)
                 txbArrayList(x, 0).BackColor = Color.Green
                 txbArrayList(x, 1).BackColor = Color.Green
                 txbArrayList(x, 2).BackColor = Color.Green
@@ -146,12 +146,12 @@ Partial Public Class mainForm
         Dim x As Integer
 
         For x = 0 To prodArray.GetLength(1) - 1
-            tgtFullCount += prodArray(2, x)
-            If prodArray(3, x) = "-1" And prodArray(4, x) = "-1" Then
-                prodArray(5, x) = prodArray(2, x)
-                prodArray(7, x) = 1
-                prodArray(3, x) = 0
-                prodArray(4, x) = 0
+            tgtFullCount += prodArray(itemCode.count, x)
+            If prodArray(itemCode.face, x) = "-1" And prodArray(itemCode.eye, x) = "-1" Then
+                prodArray(itemCode.chkCount, x) = prodArray(itemCode.count, x)
+                prodArray(itemCode.type, x) = 1
+                prodArray(itemCode.face, x) = 0
+                prodArray(itemCode.eye, x) = 0
                 txbArrayList(x, 2).Text = 0
                 ' Completed items stay editable only in rdbAuto2 mode.
                 If rdbAuto2.Checked = True Then
@@ -163,16 +163,16 @@ Partial Public Class mainForm
                     txbArrayList(x, 1).Enabled = False
                     txbArrayList(x, 2).Enabled = False
                 End If
-                nowFullCountBack += prodArray(2, x)
+                nowFullCountBack += prodArray(itemCode.count, x)
             Else
                 ' In rdbAuto2 mode the remaining items are shown green with their target quantity.
                 If rdbAuto2.Checked = True Then
-                    txbArrayList(x, 2).Text = prodArray(2, x)
+                    txbArrayList(x, 2).Text = prodArray(itemCode.count, x)
                     txbArrayList(x, 0).BackColor = Color.Green
                     txbArrayList(x, 1).BackColor = Color.Green
                     txbArrayList(x, 2).BackColor = Color.Green
                 End If
-                prodArray(7, x) = 0
+                prodArray(itemCode.type, x) = 0
             End If
         Next
 
@@ -286,7 +286,7 @@ Partial Public Class mainForm
                             ' Counted quantities are cleared before the checks so counts left from
                             ' an earlier package cannot satisfy countCompare.
                             For intCnt As Integer = 0 To prodArray.GetLength(1) - 1
-                                prodArray(5, intCnt) = 0
+                                prodArray(itemCode.chkCount, intCnt) = 0
                             Next
                             If usePacking() Then
                                 Exit Function
@@ -466,7 +466,7 @@ Partial Public Class mainForm
         ' Target (row 2) and counted (row 5) are compared as stored strings, so both must be
         ' written in the same form, e.g. "10" and "10".
         For cnt = 0 To prodArray.GetLength(1) - 1
-            If prodArray(2, cnt) <> prodArray(5, cnt) Then
+            If prodArray(itemCode.count, cnt) <> prodArray(itemCode.chkCount, cnt) Then
                 errorOut("수량오류")
                 errorGen("수량이 맞지 않는 품목이 존재합니다. 제품을 확인하여 주십시오.")
                 Return True
@@ -486,7 +486,7 @@ Partial Public Class mainForm
                 "' WHERE PackingCode = '" + sqlEscape(playCode) + "'"
         If mySQLModule.DBCommand(DBCmd) Then
             For iCnt As Integer = 0 To prodArray.GetLength(1) - 1
-                txbArrayList(iCnt, 2).Text = prodArray(5, iCnt)
+                txbArrayList(iCnt, 2).Text = prodArray(itemCode.chkCount, iCnt)
                 txbArrayList(iCnt, 0).BackColor = Color.Green
                 txbArrayList(iCnt, 1).BackColor = Color.Green
                 txbArrayList(iCnt, 2).BackColor = Color.Green
@@ -556,7 +556,7 @@ Partial Public Class mainForm
         For cntDup = 0 To prodArray.GetLength(1) - 1
             ' InStr matches substrings, so the scan is rejected if any item's row 6 text contains
             ' it, including inside a longer code.
-            If InStr(prodArray(6, cntDup), playCode) > 0 Then
+            If InStr(prodArray(itemCode.serialNum, cntDup), playCode) > 0 Then
                 errorOut("데이터오류")
                 errorGen("이미 포장한 데이터입니다.")
                 Return True

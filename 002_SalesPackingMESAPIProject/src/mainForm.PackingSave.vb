@@ -149,7 +149,7 @@ Partial Public Class mainForm
 
     Private Function packingDBSave(ByVal packingCode As String) As Boolean
         Dim returnValue As Boolean
-        countCommandFunc(0)
+        countCommandFunc(countSaveList.normal)
 
         ' False selects the current packing's counts rather than the day totals.
         DBCmd = dbCountReg(mySQLAddress.applySalesDB, False)

@@ -107,7 +107,7 @@ Partial Public Class mainForm
 
     '프린터 설정 변화 이벤트
     Private Sub btnPrintSave_Click(sender As Object, e As EventArgs) Handles btnPrintSave.Click
-        saveConfig(3)
+        saveConfig(saveList.print)
         MsgBox("저장을 완료하였습니다.", MsgBoxStyle.Information)
         ' The flag is cleared only after the save call returns.
         printChange = False

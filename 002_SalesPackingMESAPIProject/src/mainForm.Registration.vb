@@ -117,7 +117,7 @@ Partial Public Class mainForm
         clearNowCount()
 
         For c = 0 To prodArray.GetLength(1) - 1
-            If packingCountset(prodArray(7, c), prodArray(9, c), prodArray(2, c), prodArray(6, c)) Then Return True
+            If packingCountset(prodArray(itemCode.type, c), prodArray(itemCode.prodCode, c), prodArray(itemCode.count, c), prodArray(itemCode.serialNum, c)) Then Return True
         Next
 
         prodInCount(0) += 1
@@ -228,13 +228,13 @@ Partial Public Class mainForm
             For c = 0 To prodArray.GetLength(1) - 1
                 ' Product-list rows are looked up in the product table and all other rows in the
                 ' component table.
-                If prodArray(7, c) = 0 Then
+                If prodArray(itemCode.type, c) = 0 Then
                     dbName = mySQLAddress.applyPlistDB
                 Else
                     dbName = mySQLAddress.applyClistDB
                 End If
 
-                DBCmd = "SELECT Weight FROM " & dbName & " WHERE ItemCode = '" & sqlText(prodArray(0, c)) & "'"
+                DBCmd = "SELECT Weight FROM " & dbName & " WHERE ItemCode = '" & sqlText(prodArray(itemCode.code, c)) & "'"
                 tempWeight = DBQueryScalar(DBCmd)
 
                 If tempWeight = "False" Then
@@ -245,7 +245,7 @@ Partial Public Class mainForm
                 ' Weight is unit weight times count, rounded by CShort. For example, 250 x 3 =
                 ' 750. A product above 32767 overflows Short, which raises and makes weightSelect
                 ' return True.
-                tempInt = CShort(Val(tempWeight) * Val(prodArray(2, c)))
+                tempInt = CShort(Val(tempWeight) * Val(prodArray(itemCode.count, c)))
                 weightSum += tempInt
             Next
 
@@ -352,11 +352,11 @@ Partial Public Class mainForm
                 If loginForm.loginUse And ckbAPIuse.Checked = True Then
                     ' Keeps apiData(0) up to its first space. If it holds no space, InStr gives 0,
                     ' Mid raises, and orderSave returns False.
-                    apiData(0) = Mid(apiData(0), 1, InStr(apiData(0), " ") - 1)
+                    apiData(apiDataList.regData) = Mid(apiData(apiDataList.regData), 1, InStr(apiData(apiDataList.regData), " ") - 1)
 
                     For c = 0 To prodArray.GetLength(1) - 1
-                        DBCmd = "INSERT INTO " & mySQLAddress.applyOrderDB & "(DATETIME,Order_Code,DATE,Account_Code,Account_Name,Orderer_Code,Orderer_Name,Receiver_Name,Phone_Number,ZipCode,Address,Shipment_Date,Item_Code,Item_Name,Item_Count,Apply_Face,Apply_Eye,Invoice_Number,Packing_Code,Serial_Number,release_state) VALUE(Now(),'" & sqlText(orderCode) & "','" & sqlText(apiData(0)) & "','" &
-                                                                                                            sqlText(apiData(1)) & "','" & sqlText(apiData(2)) & "','" & sqlText(apiData(3)) & "','" & sqlText(apiData(4)) & "','" & sqlText(apiData(4)) & "','" & sqlText(apiData(5)) & "','" & sqlText(apiData(6)) & "','" & sqlText(apiData(8)) & "','" & shipmentDate & "','" & sqlText(prodArray(0, c)) & "','" & sqlText(prodArray(1, c)) & "','" & sqlText(prodArray(2, c)) & "','" & sqlText(prodArray(3, c)) & "','" & sqlText(prodArray(4, c)) & "'," & saveInvoice & ",'" & sqlText(choiceNum) & "','" & sqlText(prodArray(6, c)) & "','release')"
+                        DBCmd = "INSERT INTO " & mySQLAddress.applyOrderDB & "(DATETIME,Order_Code,DATE,Account_Code,Account_Name,Orderer_Code,Orderer_Name,Receiver_Name,Phone_Number,ZipCode,Address,Shipment_Date,Item_Code,Item_Name,Item_Count,Apply_Face,Apply_Eye,Invoice_Number,Packing_Code,Serial_Number,release_state) VALUE(Now(),'" & sqlText(orderCode) & "','" & sqlText(apiData(apiDataList.regData)) & "','" &
+                                                                                                            sqlText(apiData(apiDataList.accountCode)) & "','" & sqlText(apiData(apiDataList.accountName)) & "','" & sqlText(apiData(apiDataList.ordererCode)) & "','" & sqlText(apiData(apiDataList.ordererName)) & "','" & sqlText(apiData(apiDataList.ordererName)) & "','" & sqlText(apiData(apiDataList.phone)) & "','" & sqlText(apiData(apiDataList.zip)) & "','" & sqlText(apiData(apiDataList.address)) & "','" & shipmentDate & "','" & sqlText(prodArray(itemCode.code, c)) & "','" & sqlText(prodArray(itemCode.name, c)) & "','" & sqlText(prodArray(itemCode.count, c)) & "','" & sqlText(prodArray(itemCode.face, c)) & "','" & sqlText(prodArray(itemCode.eye, c)) & "'," & saveInvoice & ",'" & sqlText(choiceNum) & "','" & sqlText(prodArray(itemCode.serialNum, c)) & "','release')"
 
                         If DBCommand(DBCmd) = False Then
                             errorOut("등록오류")
@@ -377,7 +377,7 @@ Partial Public Class mainForm
                     If setCodeUse Then
                         If setCodeInsert() Then
                             For c = 0 To prodArray.GetLength(1) - 1
-                                DBCmd = "SELECT COUNT(Order_Code) FROM " & mySQLAddress.applyOrderDB & " WHERE Order_Code = '" & sqlText(orderCode) & "' AND Item_Code = '" & sqlText(prodArray(0, c)) & "'"
+                                DBCmd = "SELECT COUNT(Order_Code) FROM " & mySQLAddress.applyOrderDB & " WHERE Order_Code = '" & sqlText(orderCode) & "' AND Item_Code = '" & sqlText(prodArray(itemCode.code, c)) & "'"
                                 Dim resultCount As String = DBQueryScalar(DBCmd)
 
                                 If resultCount = "False" Then
@@ -390,13 +390,13 @@ Partial Public Class mainForm
                                     ' defaultData entries are already quoted or the word NULL, so
                                     ' they are joined without quotes. Their order must match the
                                     ' SELECT in setCodeInsert.
-                                    DBCmd = "INSERT INTO " & mySQLAddress.applyOrderDB & "(DATETIME,Order_Code,DATE,Account_Code,Account_Name,Charge_Code,Warehouse,Orderer_Code,Orderer_Name,Country,Receiver_Name,Phone_Number,ZipCode,Address,Refer,Shipment_Date,Item_Code,Item_Name,Item_Count,Apply_Face,Apply_Eye,Invoice_Number,Packing_Code,Serial_Number,release_state) VALUE(Now(),'" & sqlText(orderCode) & "'," & defaultData(0) & "," &
-                                                                                                                defaultData(1) & "," & defaultData(2) & "," & defaultData(3) & "," & defaultData(4) & "," & defaultData(5) & "," & defaultData(6) & "," & defaultData(7) & "," & defaultData(8) & "," & defaultData(9) & "," &
-                                                                                                                defaultData(10) & "," & defaultData(11) & "," & defaultData(12) & ",'" & shipmentDate & "','" & sqlText(prodArray(0, c)) & "','" & sqlText(prodArray(1, c)) & "','" & sqlText(prodArray(2, c)) & "','" & sqlText(prodArray(3, c)) & "','" & sqlText(prodArray(4, c)) & "'," & saveInvoice & ",'" & sqlText(choiceNum) & "','" & sqlText(prodArray(6, c)) &
+                                    DBCmd = "INSERT INTO " & mySQLAddress.applyOrderDB & "(DATETIME,Order_Code,DATE,Account_Code,Account_Name,Charge_Code,Warehouse,Orderer_Code,Orderer_Name,Country,Receiver_Name,Phone_Number,ZipCode,Address,Refer,Shipment_Date,Item_Code,Item_Name,Item_Count,Apply_Face,Apply_Eye,Invoice_Number,Packing_Code,Serial_Number,release_state) VALUE(Now(),'" & sqlText(orderCode) & "'," & defaultData(defaultList.regDate) & "," &
+                                                                                                                defaultData(defaultList.accCode) & "," & defaultData(defaultList.accName) & "," & defaultData(defaultList.chrCode) & "," & defaultData(defaultList.warehouse) & "," & defaultData(defaultList.ordCode) & "," & defaultData(defaultList.ordName) & "," & defaultData(defaultList.country) & "," & defaultData(defaultList.recName) & "," & defaultData(defaultList.phone) & "," &
+                                                                                                                defaultData(defaultList.zip) & "," & defaultData(defaultList.address) & "," & defaultData(defaultList.refer) & ",'" & shipmentDate & "','" & sqlText(prodArray(itemCode.code, c)) & "','" & sqlText(prodArray(itemCode.name, c)) & "','" & sqlText(prodArray(itemCode.count, c)) & "','" & sqlText(prodArray(itemCode.face, c)) & "','" & sqlText(prodArray(itemCode.eye, c)) & "'," & saveInvoice & ",'" & sqlText(choiceNum) & "','" & sqlText(prodArray(itemCode.serialNum, c)) &
                                                                                                                 "','release')"
                                 Else
-                                    DBCmd = "UPDATE " & mySQLAddress.applyOrderDB & " SET Shipment_Date = '" & shipmentDate & "', Item_Count = '" & sqlText(prodArray(2, c)) & "', Invoice_Number = " & saveInvoice & ", Packing_Code='" & sqlText(choiceNum) & "',Serial_Number='" & sqlText(prodArray(6, c)) & "',release_state='release' WHERE Order_Code = '" & sqlText(orderCode) &
-                                    "' AND Item_Code = '" & sqlText(prodArray(0, c)) & "'"
+                                    DBCmd = "UPDATE " & mySQLAddress.applyOrderDB & " SET Shipment_Date = '" & shipmentDate & "', Item_Count = '" & sqlText(prodArray(itemCode.count, c)) & "', Invoice_Number = " & saveInvoice & ", Packing_Code='" & sqlText(choiceNum) & "',Serial_Number='" & sqlText(prodArray(itemCode.serialNum, c)) & "',release_state='release' WHERE Order_Code = '" & sqlText(orderCode) &
+                                    "' AND Item_Code = '" & sqlText(prodArray(itemCode.code, c)) & "'"
                                 End If
 
                                 If DBCommand(DBCmd) = False Then
@@ -416,8 +416,8 @@ Partial Public Class mainForm
                         End If
                     Else
                         For c = 0 To prodArray.GetLength(1) - 1
-                            DBCmd = "UPDATE " & mySQLAddress.applyOrderDB & " SET Shipment_Date = '" & shipmentDate & "', Invoice_Number = " & saveInvoice & ", Packing_Code='" & sqlText(choiceNum) & "',Serial_Number='" & sqlText(prodArray(6, c)) & "',release_state='release' WHERE Order_Code = '" & sqlText(orderCode) &
-                                    "' AND Item_Code = '" & sqlText(prodArray(0, c)) & "'"
+                            DBCmd = "UPDATE " & mySQLAddress.applyOrderDB & " SET Shipment_Date = '" & shipmentDate & "', Invoice_Number = " & saveInvoice & ", Packing_Code='" & sqlText(choiceNum) & "',Serial_Number='" & sqlText(prodArray(itemCode.serialNum, c)) & "',release_state='release' WHERE Order_Code = '" & sqlText(orderCode) &
+                                    "' AND Item_Code = '" & sqlText(prodArray(itemCode.code, c)) & "'"
 
                             If DBCommand(DBCmd) = False Then
                                 errorOut("등록오류")
@@ -518,21 +518,21 @@ Partial Public Class mainForm
             Next
         Else
             For c = 0 To prodArray.GetLength(1) - 1
-                If prodArray(7, c) = 0 Then
+                If prodArray(itemCode.type, c) = 0 Then
                     If invoiceCode = String.Empty Then
-                        saveData = "{""expectedOutCount"":" & prodArray(2, c) & ",""serialNumber"":""" & prodArray(6, c) & """}"
+                        saveData = "{""expectedOutCount"":" & prodArray(itemCode.count, c) & ",""serialNumber"":""" & prodArray(itemCode.serialNum, c) & """}"
                     Else
-                        saveData = "{""expectedOutCount"":" & prodArray(2, c) & ",""serialNumber"":""" & prodArray(6, c) & """,""invoiceNumber"":""" & invoiceCode & """}"
+                        saveData = "{""expectedOutCount"":" & prodArray(itemCode.count, c) & ",""serialNumber"":""" & prodArray(itemCode.serialNum, c) & """,""invoiceNumber"":""" & invoiceCode & """}"
                     End If
                 Else
                     If invoiceCode = String.Empty Then
-                        saveData = "{""expectedOutCount"":" & prodArray(2, c) & "}"
+                        saveData = "{""expectedOutCount"":" & prodArray(itemCode.count, c) & "}"
                     Else
-                        saveData = "{""expectedOutCount"":" & prodArray(2, c) & ",""invoiceNumber"":""" & invoiceCode & """}"
+                        saveData = "{""expectedOutCount"":" & prodArray(itemCode.count, c) & ",""invoiceNumber"":""" & invoiceCode & """}"
                     End If
                 End If
 
-                resultOut = apiRequest_PUT(saveData, prodArray(10, c))
+                resultOut = apiRequest_PUT(saveData, prodArray(itemCode.id, c))
                 If resultOut = "-1" Then
                     errorOut("MES오류")
                     errorGen("MES에 해당 데이터가 존재하지 않습니다. 확인하여 주십시오.")
@@ -548,7 +548,7 @@ Partial Public Class mainForm
         Try
             Dim apiSum As Short
 
-            If prodArray(7, chkNum) = 0 Then
+            If prodArray(itemCode.type, chkNum) = 0 Then
                 apiSum = UBound(Split(serStr, "/"))
                 apiArray(7, apiNum) = 0
                 ' Moves the first apiArray(2, apiNum) serials from serStr into apiArray(6, apiNum)
@@ -594,21 +594,21 @@ Partial Public Class mainForm
     Private Function mesDataReg(num As Short) As Boolean
         Dim saveData As String  'API Serial 데이터 관련 추출
 
-        If prodArray(7, num) = 0 Then
+        If prodArray(itemCode.type, num) = 0 Then
             If invoiceCode = String.Empty Then
-                saveData = "{""expectedOutCount"":" & prodArray(2, num) & ",""serialNumber"":""" & prodArray(6, num) & """}"
+                saveData = "{""expectedOutCount"":" & prodArray(itemCode.count, num) & ",""serialNumber"":""" & prodArray(itemCode.serialNum, num) & """}"
             Else
-                saveData = "{""expectedOutCount"":" & prodArray(2, num) & ",""serialNumber"":""" & prodArray(6, num) & """,""invoiceNumber"":""" & invoiceCode & """}"
+                saveData = "{""expectedOutCount"":" & prodArray(itemCode.count, num) & ",""serialNumber"":""" & prodArray(itemCode.serialNum, num) & """,""invoiceNumber"":""" & invoiceCode & """}"
             End If
         Else
             If invoiceCode = String.Empty Then
-                saveData = "{""expectedOutCount"":" & prodArray(2, num) & "}"
+                saveData = "{""expectedOutCount"":" & prodArray(itemCode.count, num) & "}"
             Else
-                saveData = "{""expectedOutCount"":" & prodArray(2, num) & ",""invoiceNumber"":""" & invoiceCode & """}"
+                saveData = "{""expectedOutCount"":" & prodArray(itemCode.count, num) & ",""invoiceNumber"":""" & invoiceCode & """}"
             End If
         End If
 
-        Dim resultOut As String = apiRequest_PUT(saveData, prodArray(10, num))
+        Dim resultOut As String = apiRequest_PUT(saveData, prodArray(itemCode.id, num))
 
         If resultOut = "-1" Then
             errorOut("MES오류")
@@ -674,7 +674,7 @@ Partial Public Class mainForm
             End If
 
             For c = 0 To prodArray.GetLength(1) - 1
-                DBCmd = "INSERT INTO " & mySQLAddress.applyHistoryDB & "(PackingCode,ItemCode,ItemCount,SerialNumber) VALUE('" & sqlText(choiceNum) & "','" & sqlText(prodArray(0, c)) & "','" & sqlText(prodArray(2, c)) & "','" & sqlText(prodArray(6, c)) & "')"
+                DBCmd = "INSERT INTO " & mySQLAddress.applyHistoryDB & "(PackingCode,ItemCode,ItemCount,SerialNumber) VALUE('" & sqlText(choiceNum) & "','" & sqlText(prodArray(itemCode.code, c)) & "','" & sqlText(prodArray(itemCode.count, c)) & "','" & sqlText(prodArray(itemCode.serialNum, c)) & "')"
                 If DBCommand(DBCmd) = False Then
                     errorOut("등록오류")
                     errorGen("데이터 내역을 등록하는 과정에서 오류가 발생하였습니다.")

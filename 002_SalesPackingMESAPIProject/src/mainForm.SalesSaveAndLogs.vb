@@ -179,7 +179,7 @@ Partial Public Class mainForm
                               , BloomingMoistureGel250Cnt
                           FROM " & applyCountDB & " WHERE DATETIME = '" & classYMD & "'"
 
-                countCommandFunc(0)
+                countCommandFunc(countSaveList.normal)
             ElseIf rdbAuto1.Checked = True Then
                 'mySQLDB 현재 수량 불러온다
                 DBCmd = "SELECT AutoPackCnt
@@ -304,7 +304,7 @@ Partial Public Class mainForm
                                   , APBloomingMoistureGel250Cnt
                               FROM " & applyCountDB & " WHERE DATETIME = '" & classYMD & "'"
 
-                countCommandFunc(1)
+                countCommandFunc(countSaveList.autopack)
             Else
                 'mySQLDB 현재 수량 불러온다
                 DBCmd = "SELECT AutoWeightCnt
@@ -429,7 +429,7 @@ Partial Public Class mainForm
                                   , AWBloomingMoistureGel250Cnt
                               FROM " & applyCountDB & " WHERE DATETIME = '" & classYMD & "'"
 
-                countCommandFunc(2)
+                countCommandFunc(countSaveList.autoWeight)
             End If
 
             '현재 수량 배열에 대입
@@ -499,7 +499,7 @@ Partial Public Class mainForm
                 ' eventTime, invoiceCode and packingCode. prodArray needs at least seven rows, and
                 ' apiData at least six entries. Row 5 of prodArray is not written.
                 For saveIndex = 0 To prodArray.GetLength(1) - 1
-                    distLogData = orderCode & "," & eventLogName & "," & eventTime & "," & apiData(4) & "," & apiData(5) & "," & prodArray(0, saveIndex) & "," & prodArray(1, saveIndex) & "," & prodArray(2, saveIndex) & "," & prodArray(3, saveIndex) & "," & prodArray(4, saveIndex) & "," & invoiceCode & "," & packingCode & "," & prodArray(6, saveIndex)
+                    distLogData = orderCode & "," & eventLogName & "," & eventTime & "," & apiData(apiDataList.ordererName) & "," & apiData(apiDataList.phone) & "," & prodArray(itemCode.code, saveIndex) & "," & prodArray(itemCode.name, saveIndex) & "," & prodArray(itemCode.count, saveIndex) & "," & prodArray(itemCode.face, saveIndex) & "," & prodArray(itemCode.eye, saveIndex) & "," & invoiceCode & "," & packingCode & "," & prodArray(itemCode.serialNum, saveIndex)
 
                     ' The file is read and rewritten whole for each item, so an order with N items
                     ' rewrites the day's file N times.

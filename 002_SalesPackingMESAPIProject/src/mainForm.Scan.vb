@@ -128,7 +128,7 @@ Partial Public Class mainForm
         fullLoad(sender, e)     'API주기 및 인증 토큰 불러오기
 
         ' Saved settings are loaded only when the form opens in mode 2.
-        If rdbMode2.Checked Then loadConfig(4) '설정값 불러오기 Manual포장으로 설정(헌곳에서 실행)
+        If rdbMode2.Checked Then loadConfig(saveList.lastCount) '설정값 불러오기 Manual포장으로 설정(헌곳에서 실행)
 
         countView()     '카운트 출력
 
@@ -312,18 +312,18 @@ autoPass:
     ''' product, 9 to 13 a component, and 8 or fewer is unknown.
     ''' </summary>
     Private Function MasCodeParsing() As String       '제품구분해주는 함수
-        If playCode.Length >= 14 Then
-            If InStr(1, playCode, codeState(0)) > 0 Then
+        If playCode.Length >= stateLength Then
+            If InStr(1, playCode, codeState(codeStateList.ERP)) > 0 Then
                 Return "ERPORDER"
-            ElseIf InStr(1, playCode, codeState(1)) > 0 Then
+            ElseIf InStr(1, playCode, codeState(codeStateList.MES)) > 0 Then
                 Return "MESORDER"
             Else
                 Return "NONORDER" '존재하지 않는 패킹번호
             End If
         Else 'Product Barcode
-            If playCode.Length = 12 Then
+            If playCode.Length = prodCodeLength Then
                 Return "PRODSCAN"
-            ElseIf playCode.Length > 8 Then
+            ElseIf playCode.Length > comCodeLength Then
                 Return "COMSCAN"
             Else
                 Return "NONPACK" '   존재하지 않는 디바이스번호
@@ -366,8 +366,8 @@ autoPass:
         ' returns False.
         If Not prodArray.GetLength(1) > 0 Then Return True
         For k = 0 To prodArray.GetLength(1) - 1
-            prodArray(5, k) = "0"
-            prodArray(6, k) = String.Empty
+            prodArray(itemCode.chkCount, k) = "0"
+            prodArray(itemCode.serialNum, k) = String.Empty
         Next
 
         Return False
@@ -442,10 +442,10 @@ autoPass:
                     ' In weight mode every box is checked fresh, so recognised counts are zeroed
                     ' before each product scan.
                     For i As Integer = 0 To prodArray.GetLength(1) - 1
-                        prodArray(5, i) = "0"
+                        prodArray(itemCode.chkCount, i) = "0"
                         txbColorReset(i, txbArrayList(i, 0)) : txbColorReset(i, txbArrayList(i, 1))
 
-                        txbArrayList(i, 2).Text = prodArray(5, i)
+                        txbArrayList(i, 2).Text = prodArray(itemCode.chkCount, i)
                         txbColorReset(i, txbArrayList(i, 2))
 
                     Next
@@ -478,11 +478,11 @@ autoPass:
                         If ckbPrinter.Checked Then ReDim printSerial(0)
 
                         For i As Integer = 0 To prodArray.GetLength(1) - 1
-                            prodArray(5, i) = "0" : prodArray(6, i) = String.Empty
+                            prodArray(itemCode.chkCount, i) = "0" : prodArray(itemCode.serialNum, i) = String.Empty
                             txbColorReset(i, txbArrayList(i, 0)) : txbColorReset(i, txbArrayList(i, 1))
 
 
-                            txbArrayList(i, 2).Text = prodArray(5, i)
+                            txbArrayList(i, 2).Text = prodArray(itemCode.chkCount, i)
                             txbColorReset(i, txbArrayList(i, 2))
 
                         Next
@@ -503,7 +503,7 @@ autoPass:
                         For i As Integer = 0 To prodArray.GetLength(1) - 1
                             ' Items flagged 1 in row 7 are treated as fully counted, so row 5
                             ' takes the ordered quantity from row 2.
-                            If prodArray(7, i) = 1 Then prodArray(5, i) = prodArray(2, i)
+                            If prodArray(itemCode.type, i) = 1 Then prodArray(itemCode.chkCount, i) = prodArray(itemCode.count, i)
                         Next
 
                         If MasProdCompareFunc() Then
@@ -563,7 +563,7 @@ autoPass:
             If MasPlayFunc() Then '바코드 입력 처리
                 ' A slip scan never saves. Only a product scan that brings nowFullCount to
                 ' tgtFullCount saves, and only in barcode mode.
-                If playCode.Length < 14 Then
+                If playCode.Length < stateLength Then
                     If nowFullCount = tgtFullCount Then
                         If chbUseBarcode.Checked Then saveStart()
                     End If
@@ -617,7 +617,7 @@ autoPass:
             End If
 
             If packingRun() Then
-                If playCode.Length < 14 Then
+                If playCode.Length < stateLength Then
                     If nowFullCount = tgtFullCount Then
                         If chbUseBarcode.Checked Then saveStart()
                     End If
@@ -747,7 +747,7 @@ autoPass:
                 Next
 
                 ' A description of "0" is shown as empty.
-                If apiData(7) = "0" Then apiData(7) = String.Empty
+                If apiData(apiDataList.refer) = "0" Then apiData(apiDataList.refer) = String.Empty
 
                 Return True
             End If
@@ -792,25 +792,25 @@ autoPass:
                     For k = 0 To 3
                         Select Case k
                             Case 0
-                                prodArray(0, j) = CStr(pgDataQuery(cntData))
+                                prodArray(itemCode.code, j) = CStr(pgDataQuery(cntData))
                             Case 1
-                                prodArray(1, j) = CStr(pgDataQuery(cntData))
+                                prodArray(itemCode.name, j) = CStr(pgDataQuery(cntData))
                             Case 2
-                                prodArray(2, j) = CStr(pgDataQuery(cntData))
+                                prodArray(itemCode.count, j) = CStr(pgDataQuery(cntData))
                             Case 3
-                                prodArray(10, j) = CStr(pgDataQuery(cntData))
+                                prodArray(itemCode.id, j) = CStr(pgDataQuery(cntData))
                             Case Else
                                 MsgBox("잘못된 경로 개입입니다. useAPIDirect !", vbCritical)
                                 Return False
                         End Select
                         cntData += 1
                     Next
-                    prodArray(5, j) = "0"   '인식수량 초기화
-                    prodArray(6, j) = Nothing
+                    prodArray(itemCode.chkCount, j) = "0"   '인식수량 초기화
+                    prodArray(itemCode.serialNum, j) = Nothing
 
                     ' The quantity string is converted implicitly and added to the slip's target
                     ' total.
-                    nowFullCount += prodArray(2, j)   '제품별 목표수량 총합
+                    nowFullCount += prodArray(itemCode.count, j)   '제품별 목표수량 총합
                 Next
 
                 Return True
@@ -848,8 +848,8 @@ autoPass:
             ' Exactly two values mean one grouped row. More values mean the slip has differing
             ' orderer data.
             If sqlDataQuery.Length = 2 Then
-                apiData(4) = CStr(sqlDataQuery(0))
-                apiData(5) = CStr(sqlDataQuery(1))
+                apiData(apiDataList.ordererName) = CStr(sqlDataQuery(0))
+                apiData(apiDataList.phone) = CStr(sqlDataQuery(1))
             Else
                 errorOut("데이터오류")
                 errorGen("서로 다른 데이터가 존재합니다.")
@@ -875,9 +875,9 @@ autoPass:
 
             ' A shot count of "0" is taken from the product list table. An item missing there
             ' fails the whole slip.
-            If prodArray(3, i) = "0" Then
+            If prodArray(itemCode.face, i) = "0" Then
                 'Face_shot이 0일 경우 DB에 있는 데이터로 대체
-                DBCmd = "SELECT FaceShot FROM " & mySQLAddress.applyPlistDB & " WHERE ItemCode = '" & escapeMySqlText(prodArray(0, i)) & "'"
+                DBCmd = "SELECT FaceShot FROM " & mySQLAddress.applyPlistDB & " WHERE ItemCode = '" & escapeMySqlText(prodArray(itemCode.code, i)) & "'"
                 Dim result As String = mySQLModule.DBQueryScalar(DBCmd)
 
                 If result = "False" Then
@@ -886,10 +886,10 @@ autoPass:
                     Return False
 
                 End If
-                prodArray(3, i) = result
+                prodArray(itemCode.face, i) = result
             End If
-            If prodArray(4, i) = "0" Then
-                DBCmd = "SELECT EyeShot FROM " & mySQLAddress.applyPlistDB & " WHERE ItemCode = '" & escapeMySqlText(prodArray(0, i)) & "'"
+            If prodArray(itemCode.eye, i) = "0" Then
+                DBCmd = "SELECT EyeShot FROM " & mySQLAddress.applyPlistDB & " WHERE ItemCode = '" & escapeMySqlText(prodArray(itemCode.code, i)) & "'"
                 Dim result As String = mySQLModule.DBQueryScalar(DBCmd)
 
                 If result = "False" Then
@@ -898,7 +898,7 @@ autoPass:
                     Return False
 
                 End If
-                prodArray(4, i) = result
+                prodArray(itemCode.eye, i) = result
             End If
         Next
 
@@ -935,7 +935,7 @@ autoPass:
 
                     For k = 0 To 4
                         prodArray(k, j) = CStr(sqlDataQuery(cntData))
-                        If k = 2 Then nowFullCount += prodArray(2, j)
+                        If k = 2 Then nowFullCount += prodArray(itemCode.count, j)
 
                         cntData += 1
                     Next

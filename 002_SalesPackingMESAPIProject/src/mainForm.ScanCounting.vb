@@ -11,15 +11,15 @@ Partial Public Class mainForm
         Dim fullRow As Boolean = False
 
         For i As Integer = 0 To prodArray.GetLength(1) - 1
-            If Array.IndexOf(codes, prodArray(0, i)) < 0 Then Continue For
-            If Val(prodArray(5, i)) >= Val(prodArray(2, i)) Then
+            If Array.IndexOf(codes, prodArray(itemCode.code, i)) < 0 Then Continue For
+            If Val(prodArray(itemCode.chkCount, i)) >= Val(prodArray(itemCode.count, i)) Then
                 fullRow = True
                 Continue For
             End If
 
-            prodArray(5, i) = CStr(Val(prodArray(5, i)) + 1)
-            txbArrayList(i, 2).Text = prodArray(5, i)
-            If Val(prodArray(5, i)) = Val(prodArray(2, i)) Then
+            prodArray(itemCode.chkCount, i) = CStr(Val(prodArray(itemCode.chkCount, i)) + 1)
+            txbArrayList(i, 2).Text = prodArray(itemCode.chkCount, i)
+            If Val(prodArray(itemCode.chkCount, i)) = Val(prodArray(itemCode.count, i)) Then
                 txbArrayList(i, 0).BackColor = Color.Green
                 txbArrayList(i, 1).BackColor = Color.Green
                 txbArrayList(i, 2).BackColor = Color.Green
@@ -42,10 +42,10 @@ Partial Public Class mainForm
     ''' labels to print.
     ''' </summary>
     Private Sub addScanSerial(row As Integer)
-        If prodArray(6, row) = Nothing Then
-            prodArray(6, row) = playCode
+        If prodArray(itemCode.serialNum, row) = Nothing Then
+            prodArray(itemCode.serialNum, row) = playCode
         Else
-            prodArray(6, row) = prodArray(6, row) & "/" & playCode
+            prodArray(itemCode.serialNum, row) = prodArray(itemCode.serialNum, row) & "/" & playCode
         End If
 
         If ckbPrinter.Checked Then
@@ -63,8 +63,8 @@ Partial Public Class mainForm
 
         addScanSerial(row)
         ' Saving reads the product flag and the product code of each row (packingCountset).
-        prodArray(7, row) = "0"
-        prodArray(9, row) = setInfo(11)
+        prodArray(itemCode.type, row) = "0"
+        prodArray(itemCode.prodCode, row) = setInfo(setInfoList.prodCode)
         tgtFullCount += 1
         Return True
     End Function
@@ -77,8 +77,8 @@ Partial Public Class mainForm
         Dim row As Integer = countScanRow(Split(name, "/"))
         If row < 0 Then Return False
 
-        prodArray(7, row) = "1"
-        prodArray(9, row) = setInfo(11)
+        prodArray(itemCode.type, row) = "1"
+        prodArray(itemCode.prodCode, row) = setInfo(setInfoList.prodCode)
         tgtFullCount += 1
         Return True
     End Function
@@ -125,16 +125,16 @@ Partial Public Class mainForm
             Next
 
             For i As Integer = 0 To prodArray.GetLength(1) - 1
-                If Val(prodArray(7, i)) <> 0 Then Continue For
+                If Val(prodArray(itemCode.type, i)) <> 0 Then Continue For
 
-                Dim prodCode As Integer = CInt(Val(prodArray(9, i)))
+                Dim prodCode As Integer = CInt(Val(prodArray(itemCode.prodCode, i)))
                 Dim serials As New List(Of String)
-                Do While serials.Count < Val(prodArray(2, i)) And stored(prodCode).Count > 0
+                Do While serials.Count < Val(prodArray(itemCode.count, i)) And stored(prodCode).Count > 0
                     serials.Add(stored(prodCode).Dequeue())
                 Loop
-                prodArray(6, i) = Join(serials.ToArray(), "/")
+                prodArray(itemCode.serialNum, i) = Join(serials.ToArray(), "/")
                 ' countCompare compares the texts, so a full row takes the quantity's own text.
-                prodArray(5, i) = If(serials.Count = Val(prodArray(2, i)), prodArray(2, i), CStr(serials.Count))
+                prodArray(itemCode.chkCount, i) = If(serials.Count = Val(prodArray(itemCode.count, i)), prodArray(itemCode.count, i), CStr(serials.Count))
                 tgtFullCount += serials.Count
             Next
 
@@ -195,16 +195,16 @@ Partial Public Class mainForm
             End If
             For i As Integer = 0 To prodArray.GetLength(1) - 1
                 Dim item(10) As String
-                item(0) = prodArray(0, i)
-                item(1) = prodArray(1, i)
+                item(0) = prodArray(itemCode.code, i)
+                item(1) = prodArray(itemCode.name, i)
                 ' The quantity of a set item is per set; -1 shots mark a component (as in MassProdProcess).
-                item(2) = CStr(Val(prodArray(2, i)) * Val(orgArray(2, r)))
-                item(3) = If(prodArray(3, i) = "-1", "0", prodArray(3, i))
-                item(4) = If(prodArray(4, i) = "-1", "0", prodArray(4, i))
+                item(2) = CStr(Val(prodArray(itemCode.count, i)) * Val(orgArray(2, r)))
+                item(3) = If(prodArray(itemCode.face, i) = "-1", "0", prodArray(itemCode.face, i))
+                item(4) = If(prodArray(itemCode.eye, i) = "-1", "0", prodArray(itemCode.eye, i))
                 item(5) = "0"
-                item(7) = If(prodArray(3, i) = "-1" And prodArray(4, i) = "-1", "1", "0")
+                item(7) = If(prodArray(itemCode.face, i) = "-1" And prodArray(itemCode.eye, i) = "-1", "1", "0")
                 item(8) = orgArray(0, r)
-                item(9) = prodArray(9, i)
+                item(9) = prodArray(itemCode.prodCode, i)
                 If orgArray.GetLength(0) > 10 Then item(10) = orgArray(10, r)
                 mergeItemRow(rows, item)
             Next

@@ -14,7 +14,7 @@ Partial Public Class mainForm
             ' Column 6 may hold several codes joined by "/". The smallest numeric one is chosen by
             ' value, not by text, so "99" beats "100".
             For i As Integer = 0 To prodArray.GetLength(1) - 1
-                Dim splitAim As String = prodArray(6, i)
+                Dim splitAim As String = prodArray(itemCode.serialNum, i)
                 If splitAim <> Nothing Then
                     Dim separateArray() As String = Split(splitAim, "/")
                     Dim splitLength As Short = UBound(separateArray)
@@ -105,7 +105,7 @@ Partial Public Class mainForm
     Private Function prodScanCompare(prodNum As Short) As Boolean
         ' Returns False only when both shot columns equal setFace and setEye. Any difference
         ' returns True.
-        If prodArray(3, prodNum) = setFace And prodArray(4, prodNum) = setEye Then
+        If prodArray(itemCode.face, prodNum) = setFace And prodArray(itemCode.eye, prodNum) = setEye Then
             Return False '아직 덜 찍음
         Else
             Return True '다 찍음
@@ -119,7 +119,7 @@ Partial Public Class mainForm
         Try
             ' 14 or more characters is treated as an order code. Shorter input is a product, a
             ' component or the packing key.
-            If playCode.Length >= 14 Then
+            If playCode.Length >= stateLength Then
                 setCodeUse = False
                 ' This is rejected before nowFullCount is reset, so the current count is kept.
                 If modeSwitch = True And rdbMode2.Checked = True And rdbBef.Checked = True Then '출고요청모드
@@ -128,9 +128,9 @@ Partial Public Class mainForm
                 nowFullCount = 0 '전체 제품 등록 개수 초기화
 
                 ' codeState(0) is tested first, so a code containing both markers counts as ERP.
-                If InStr(1, playCode, codeState(0)) > 0 Then
+                If InStr(1, playCode, codeState(codeStateList.ERP)) > 0 Then
                     Return "ERPORDER"
-                ElseIf InStr(1, playCode, codeState(1)) > 0 Then
+                ElseIf InStr(1, playCode, codeState(codeStateList.MES)) > 0 Then
                     Return "MESORDER"
                 Else
                     Return "NONORDER"
@@ -139,9 +139,9 @@ Partial Public Class mainForm
                 If orderSwitch = True Then
                     ' Exactly 12 characters is a product, 9 to 13 characters other than 12 is a
                     ' component, and 8 or fewer is rejected.
-                    If playCode.Length = 12 Then
+                    If playCode.Length = prodCodeLength Then
                         Return "PRODSCAN"
-                    ElseIf playCode.Length > 8 Then
+                    ElseIf playCode.Length > comCodeLength Then
                         Return "COMSCAN"
                     Else
                         Return "LENGTHERROR"
@@ -199,44 +199,44 @@ Partial Public Class mainForm
     End Function
     '정보 출력
     Private Sub setInfoOut()
-        Dim opmSN As String = setInfo(0)
-        Dim facSN As String = setInfo(1)
-        Dim eyeSN As String = setInfo(2)
+        Dim opmSN As String = setInfo(setInfoList.topSerial)
+        Dim facSN As String = setInfo(setInfoList.midSerial)
+        Dim eyeSN As String = setInfo(setInfoList.botSerial)
 
         ' All three serials present means a full device, shown in the main boxes. Otherwise the
         ' single part goes to the component boxes.
         If opmSN <> "NULL" And facSN <> "NULL" And eyeSN <> "NULL" Then
-            txbMdevSN.Text = setInfo(0)
-            txbMfaceSN.Text = setInfo(1)
-            txbMeyeSN.Text = setInfo(2)
+            txbMdevSN.Text = setInfo(setInfoList.topSerial)
+            txbMfaceSN.Text = setInfo(setInfoList.midSerial)
+            txbMeyeSN.Text = setInfo(setInfoList.botSerial)
 
-            txbMdevShot.Text = setInfo(3)
-            txbMfaceShot.Text = setInfo(4)
-            txbMeyeShot.Text = setInfo(5)
+            txbMdevShot.Text = setInfo(setInfoList.topshot)
+            txbMfaceShot.Text = setInfo(setInfoList.midshot)
+            txbMeyeShot.Text = setInfo(setInfoList.botshot)
 
-            txbMmodel.Text = setInfo(6)
-            txbMnt.Text = setInfo(7)
-            txbMagent.Text = setInfo(8)
+            txbMmodel.Text = setInfo(setInfoList.model)
+            txbMnt.Text = setInfo(setInfoList.abroad)
+            txbMagent.Text = setInfo(setInfoList.agency)
         Else
-            txbCfaceSN.Text = setInfo(0)
-            txbCeyeSN.Text = setInfo(1)
-            txbCbodySN.Text = setInfo(2)
+            txbCfaceSN.Text = setInfo(setInfoList.topSerial)
+            txbCeyeSN.Text = setInfo(setInfoList.midSerial)
+            txbCbodySN.Text = setInfo(setInfoList.botSerial)
 
-            txbCfaceShot.Text = setInfo(3)
-            txbCeyeShot.Text = setInfo(4)
-            txbCbodyShot.Text = setInfo(5)
+            txbCfaceShot.Text = setInfo(setInfoList.topshot)
+            txbCeyeShot.Text = setInfo(setInfoList.midshot)
+            txbCbodyShot.Text = setInfo(setInfoList.botshot)
 
-            txbCmodel.Text = setInfo(6)
-            txbCnt.Text = setInfo(7)
-            txbCagent.Text = setInfo(8)
+            txbCmodel.Text = setInfo(setInfoList.model)
+            txbCnt.Text = setInfo(setInfoList.abroad)
+            txbCagent.Text = setInfo(setInfoList.agency)
         End If
     End Sub
 
     '타입(모델, 국가번호, 대리점번호) 확인
     Private Function typeSearch(type As Short) As Boolean
-        Dim opmSN As String = setInfo(0)
-        Dim facSN As String = setInfo(1)
-        Dim eyeSN As String = setInfo(2)
+        Dim opmSN As String = setInfo(setInfoList.topSerial)
+        Dim facSN As String = setInfo(setInfoList.midSerial)
+        Dim eyeSN As String = setInfo(setInfoList.botSerial)
 
         ' With a full set, the device serial is looked up in the device table and the face and eye
         ' serials in the cartridge table. Otherwise TDUseCompare picks the cartridge or the non-TD
@@ -261,14 +261,14 @@ Partial Public Class mainForm
             If sqlDataQuery.Length = 3 Then
                 ' The first part queried fixes model, country and agency. Every later part must
                 ' match all three, so mixed parts are rejected.
-                If setInfo(6) = Nothing And setInfo(7) = Nothing And setInfo(8) = Nothing Then
-                    setInfo(6) = sqlDataQuery(0)
-                    setInfo(7) = sqlDataQuery(1)
-                    setInfo(8) = sqlDataQuery(2)
+                If setInfo(setInfoList.model) = Nothing And setInfo(setInfoList.abroad) = Nothing And setInfo(setInfoList.agency) = Nothing Then
+                    setInfo(setInfoList.model) = sqlDataQuery(0)
+                    setInfo(setInfoList.abroad) = sqlDataQuery(1)
+                    setInfo(setInfoList.agency) = sqlDataQuery(2)
 
                     Return False
                 Else
-                    If setInfo(6) = sqlDataQuery(0) And setInfo(7) = sqlDataQuery(1) And setInfo(8) = sqlDataQuery(2) Then
+                    If setInfo(setInfoList.model) = sqlDataQuery(0) And setInfo(setInfoList.abroad) = sqlDataQuery(1) And setInfo(setInfoList.agency) = sqlDataQuery(2) Then
                         Return False
                     Else
                         errorOut("등록오류")
@@ -300,9 +300,9 @@ Partial Public Class mainForm
 
                 If DBQueryReader(DBCmd) <> 0 Then
                     If sqlDataQuery.Length = 2 Then
-                        setInfo(0) = playCode
-                        setInfo(1) = sqlDataQuery(0)
-                        setInfo(2) = sqlDataQuery(1)
+                        setInfo(setInfoList.topSerial) = playCode
+                        setInfo(setInfoList.midSerial) = sqlDataQuery(0)
+                        setInfo(setInfoList.botSerial) = sqlDataQuery(1)
 
                     Else
                         errorOut("등록오류")
@@ -315,30 +315,30 @@ Partial Public Class mainForm
                     Return False
                 End If
             ElseIf typeNum = 1 Then 'face
-                setInfo(0) = playCode
-                setInfo(1) = "NULL"
-                setInfo(2) = "NULL"
+                setInfo(setInfoList.topSerial) = playCode
+                setInfo(setInfoList.midSerial) = "NULL"
+                setInfo(setInfoList.botSerial) = "NULL"
             ElseIf typeNum = 2 Then 'eye
-                setInfo(0) = "NULL"
-                setInfo(1) = playCode
-                setInfo(2) = "NULL"
+                setInfo(setInfoList.topSerial) = "NULL"
+                setInfo(setInfoList.midSerial) = playCode
+                setInfo(setInfoList.botSerial) = "NULL"
             Else
-                setInfo(0) = "NULL"
-                setInfo(1) = "NULL"
-                setInfo(2) = playCode
+                setInfo(setInfoList.topSerial) = "NULL"
+                setInfo(setInfoList.midSerial) = "NULL"
+                setInfo(setInfoList.botSerial) = playCode
             End If
         Else '부품
-            setInfo(0) = playCode
-            setInfo(1) = "NULL"
-            setInfo(2) = "NULL"
+            setInfo(setInfoList.topSerial) = playCode
+            setInfo(setInfoList.midSerial) = "NULL"
+            setInfo(setInfoList.botSerial) = "NULL"
         End If
 
         Return True
     End Function
     Private Function shotSearch(type As Short) As Boolean
-        Dim opmSN As String = setInfo(0)
-        Dim facSN As String = setInfo(1)
-        Dim eyeSN As String = setInfo(2)
+        Dim opmSN As String = setInfo(setInfoList.topSerial)
+        Dim facSN As String = setInfo(setInfoList.midSerial)
+        Dim eyeSN As String = setInfo(setInfoList.botSerial)
 
         If opmSN <> "NULL" And facSN <> "NULL" And eyeSN <> "NULL" Then
             If type = 0 Then '기기
@@ -375,11 +375,11 @@ Partial Public Class mainForm
 
             Select Case type
                 Case 0
-                    setInfo(3) = setShotCount
+                    setInfo(setInfoList.topshot) = setShotCount
                 Case 1
-                    setInfo(4) = setShotCount
+                    setInfo(setInfoList.midshot) = setShotCount
                 Case 2
-                    setInfo(5) = setShotCount
+                    setInfo(setInfoList.botshot) = setShotCount
                 ' Only slots 0-2 have shot positions, so any other index fails.
                 Case Else
                     errorOut("등록오류")
@@ -470,7 +470,7 @@ Partial Public Class mainForm
     End Function
     'MES 출고 번호에 대한 날짜 확인 및 convert 작업
     Private Function mesDateSet() As Boolean
-        Dim mesCodeState() As String = Split(playCode, codeState(1))
+        Dim mesCodeState() As String = Split(playCode, codeState(codeStateList.MES))
         Dim lotCodeState() As String = Split(playCode, "-")
         Dim countDate As String = Nothing
 
@@ -479,7 +479,7 @@ Partial Public Class mainForm
                 ' Takes the text between the MES marker and the first "-". The length term assumes
                 ' the marker starts the code: with a marker of length L at position 1 and "-" at
                 ' position L+7, start is L+1 and length is 6.
-                countDate = Mid(playCode, InStr(playCode, codeState(1)) + codeState(1).Length, InStr(playCode, "-") - codeState(1).Length - 1)
+                countDate = Mid(playCode, InStr(playCode, codeState(codeStateList.MES)) + codeState(codeStateList.MES).Length, InStr(playCode, "-") - codeState(codeStateList.MES).Length - 1)
 
                 If countDate.Length = 6 Then
                     ' Six digits are read as YYMMDD and become "20YY-MM-DD". Any other length,
@@ -497,13 +497,13 @@ Partial Public Class mainForm
         For i As Integer = 0 To prodArray.GetLength(1) - 1
             ' Only the first returned row is used. Items missing from the product list get 0 for
             ' both shots.
-            DBCmd = "SELECT FaceShot,EyeShot FROM " & mySQLAddress.applyPlistDB & " WHERE ItemCode = '" & MySqlClient.MySqlHelper.EscapeString(If(prodArray(0, i), "")) & "'"
+            DBCmd = "SELECT FaceShot,EyeShot FROM " & mySQLAddress.applyPlistDB & " WHERE ItemCode = '" & MySqlClient.MySqlHelper.EscapeString(If(prodArray(itemCode.code, i), "")) & "'"
             If DBQueryReader(DBCmd) <> 0 Then
-                prodArray(3, i) = sqlDataQuery(0)
-                prodArray(4, i) = sqlDataQuery(1)
+                prodArray(itemCode.face, i) = sqlDataQuery(0)
+                prodArray(itemCode.eye, i) = sqlDataQuery(1)
             Else
-                prodArray(3, i) = 0
-                prodArray(4, i) = 0
+                prodArray(itemCode.face, i) = 0
+                prodArray(itemCode.eye, i) = 0
             End If
         Next
     End Sub
@@ -522,12 +522,12 @@ Partial Public Class mainForm
 
             ' The key apiCommand(6) is read at several nesting levels: here as the response
             ' status, later as the order code and the item code.
-            pData = j_RawData.SelectToken(apiCommand(6)).ToString
+            pData = j_RawData.SelectToken(apiCommand(parsingCode.code)).ToString
 
             If pData = "SUCCESS" Then
-                pData = j_RawData.SelectToken(apiCommand(0)).ToString
+                pData = j_RawData.SelectToken(apiCommand(parsingCode.data)).ToString
                 j_RawData = Newtonsoft.Json.Linq.JObject.Parse(pData)
-                pData = j_RawData.SelectToken(apiCommand(1)).ToString
+                pData = j_RawData.SelectToken(apiCommand(parsingCode.row)).ToString
 
                 If pData = "[]" Then 'mes 데이터 존재하지 않음
                     errorOut("MES오류")
@@ -537,15 +537,15 @@ Partial Public Class mainForm
 
                 Dim j_DataArray As Newtonsoft.Json.Linq.JArray = Newtonsoft.Json.Linq.JArray.Parse(pData)
                 For i As Integer = 0 To j_DataArray.Count - 1
-                    Dim pData_packOrder As String = j_DataArray(i).Item(apiCommand(8)).ToString
+                    Dim pData_packOrder As String = j_DataArray(i).Item(apiCommand(parsingCode.orderDetail)).ToString
 
                     ' Canceled entries are skipped entirely, including the playCode match test.
-                    If j_DataArray(i).Item(apiCommand(17)).ToString <> "canceled" Then
+                    If j_DataArray(i).Item(apiCommand(parsingCode.state)).ToString <> "canceled" Then
                         If pData_packOrder <> Nothing Then
                             j_RawData = Newtonsoft.Json.Linq.JObject.Parse(pData_packOrder)
-                            pData_packOrder = j_RawData.SelectToken(apiCommand(9)).ToString
+                            pData_packOrder = j_RawData.SelectToken(apiCommand(parsingCode.orderSheet)).ToString
                             j_RawData = Newtonsoft.Json.Linq.JObject.Parse(pData_packOrder)
-                            pData = j_RawData.SelectToken(apiCommand(6)).ToString
+                            pData = j_RawData.SelectToken(apiCommand(parsingCode.code)).ToString
 
                             If pData = playCode Then '스캔한 제품과 동일한 정보
                                 Dim pData_itemCode As String
@@ -555,52 +555,52 @@ Partial Public Class mainForm
                                 ' column: 0 item code, 1 name, 2 quantity, 3 and 4 shot counts, 5
                                 ' zero, 6 empty, 10 serial.
                                 ReDim Preserve prodArray(10, prodListCount)
-                                prodArray(10, prodListCount) = j_DataArray(i).Item(apiCommand(2)).ToString '시리얼 번호
+                                prodArray(itemCode.id, prodListCount) = j_DataArray(i).Item(apiCommand(parsingCode.id)).ToString '시리얼 번호
                                 ' apiData is overwritten by each matching entry, so the last match
                                 ' supplies these order-level fields.
-                                apiData(7) = j_DataArray(i).Item(apiCommand(15)).ToString '등록 상태
+                                apiData(apiDataList.refer) = j_DataArray(i).Item(apiCommand(parsingCode.refer)).ToString '등록 상태
 
-                                apiData(3) = j_RawData.SelectToken(apiCommand(10)).ToString
-                                apiData(4) = j_RawData.SelectToken(apiCommand(11)).ToString
-                                apiData(5) = j_RawData.SelectToken(apiCommand(12)).ToString
-                                apiData(6) = j_RawData.SelectToken(apiCommand(13)).ToString
-                                apiData(8) = Replace(j_RawData.SelectToken(apiCommand(14)).ToString, "'", "\'") '모델명
+                                apiData(apiDataList.ordererCode) = j_RawData.SelectToken(apiCommand(parsingCode.ordererCode)).ToString
+                                apiData(apiDataList.ordererName) = j_RawData.SelectToken(apiCommand(parsingCode.ordererName)).ToString
+                                apiData(apiDataList.phone) = j_RawData.SelectToken(apiCommand(parsingCode.phone)).ToString
+                                apiData(apiDataList.zip) = j_RawData.SelectToken(apiCommand(parsingCode.zip)).ToString
+                                apiData(apiDataList.address) = Replace(j_RawData.SelectToken(apiCommand(parsingCode.address)).ToString, "'", "\'") '모델명
 
-                                prodArray(2, prodListCount) = j_DataArray(i).Item(apiCommand(3)).ToString '수량
+                                prodArray(itemCode.count, prodListCount) = j_DataArray(i).Item(apiCommand(parsingCode.itemcount)).ToString '수량
 
-                                apiData(0) = j_DataArray(i).Item(apiCommand(4)).ToString '입고/ 출고 부분 속성
-                                pData_prodCode = j_DataArray(i).Item(apiCommand(5)).ToString
+                                apiData(apiDataList.regData) = j_DataArray(i).Item(apiCommand(parsingCode.regDate)).ToString '입고/ 출고 부분 속성
+                                pData_prodCode = j_DataArray(i).Item(apiCommand(parsingCode.account)).ToString
 
                                 If pData_prodCode <> Nothing Then '대리점, 거래처 파싱
                                     j_RawData = Newtonsoft.Json.Linq.JObject.Parse(pData_prodCode)
-                                    apiData(1) = j_RawData.SelectToken(apiCommand(6)).ToString
-                                    apiData(2) = j_RawData.SelectToken(apiCommand(7)).ToString
+                                    apiData(apiDataList.accountCode) = j_RawData.SelectToken(apiCommand(parsingCode.code)).ToString
+                                    apiData(apiDataList.accountName) = j_RawData.SelectToken(apiCommand(parsingCode.name)).ToString
                                 Else
-                                    apiData(1) = String.Empty
-                                    apiData(2) = String.Empty
+                                    apiData(apiDataList.accountCode) = String.Empty
+                                    apiData(apiDataList.accountName) = String.Empty
                                 End If
 
-                                pData_itemCode = j_DataArray(i).Item(apiCommand(16)).ToString
+                                pData_itemCode = j_DataArray(i).Item(apiCommand(parsingCode.item)).ToString
                                 If pData_itemCode <> Nothing Then
                                     j_RawData = Newtonsoft.Json.Linq.JObject.Parse(pData_itemCode)
-                                    prodArray(0, prodListCount) = j_RawData.SelectToken(apiCommand(6)).ToString '품번
-                                    prodArray(1, prodListCount) = j_RawData.SelectToken(apiCommand(7)).ToString '품목명
+                                    prodArray(itemCode.code, prodListCount) = j_RawData.SelectToken(apiCommand(parsingCode.code)).ToString '품번
+                                    prodArray(itemCode.name, prodListCount) = j_RawData.SelectToken(apiCommand(parsingCode.name)).ToString '품목명
                                 Else
                                     errorOut("등록오류")
                                     errorGen("등록 데이터 중 제품이 등록되어 있지 않는 항목이 존재합니다.")
                                     Return True
                                 End If
 
-                                prodArray(5, prodListCount) = 0 'bln (ver1.01 수정 사항)
-                                prodArray(6, prodListCount) = Nothing '7번째 배열에 대한 null 문자열 투입
+                                prodArray(itemCode.chkCount, prodListCount) = 0 'bln (ver1.01 수정 사항)
+                                prodArray(itemCode.serialNum, prodListCount) = Nothing '7번째 배열에 대한 null 문자열 투입
 
-                                nowFullCount += prodArray(2, prodListCount) '등록 예정 개수 파악
+                                nowFullCount += prodArray(itemCode.count, prodListCount) '등록 예정 개수 파악
                                 prodListCount = prodListCount + 1
                                 nonDataIndex = False
                             Else 'mes에서 다른 코드에 대한 명령어가 반입됨
                                 ' After ReDim this cell is Nothing, which equals "" here. It stays
                                 ' that way until the first match fills column 0.
-                                If prodArray(0, 0) = "" Then
+                                If prodArray(itemCode.code, 0) = "" Then
                                     nonDataIndex = True
                                 End If
 
@@ -647,15 +647,15 @@ Partial Public Class mainForm
 
         For i As Integer = 0 To prodArray.GetLength(1) - 1
             If i = 0 Then
-                SetPKCode = prodArray(0, i)
+                SetPKCode = prodArray(itemCode.code, i)
             Else
-                If SetPKCode <> prodArray(0, i) Then
+                If SetPKCode <> prodArray(itemCode.code, i) Then
                     errorGen("서로 다른 세트 코드가 존재합니다. 확인하여 주십시오." & vbCrLf)
                     Return True
                 End If
             End If
 
-            SetIdCode(i) = prodArray(10, i)
+            SetIdCode(i) = prodArray(itemCode.id, i)
         Next
 
         gbProdList.Text = "■ 출고 조건 : " & SetPKCode
@@ -705,7 +705,7 @@ Partial Public Class mainForm
                 For j As Integer = 0 To 5
                     ' ProdCode goes to column 9, so columns 5 to 8 stay empty here.
                     If j = 5 Then
-                        prodArray(9, i) = sqlDataQuery(idxCount)
+                        prodArray(itemCode.prodCode, i) = sqlDataQuery(idxCount)
                     Else
                         prodArray(j, i) = sqlDataQuery(idxCount)
                     End If
@@ -714,7 +714,7 @@ Partial Public Class mainForm
                 Next
 
                 ' This adds to nowFullCount without resetting it. codeParsing resets it.
-                nowFullCount += prodArray(2, i) '등록 예정 개수 파악
+                nowFullCount += prodArray(itemCode.count, i) '등록 예정 개수 파악
 
             Next
 

@@ -316,9 +316,9 @@ Partial Public Class mainForm
                 ' Fields 5, 6 and 8 are left empty.
                 For j = 2 To 8
                     If j = 8 Then
-                        prodArray(7, arrayCnt) = dgvEvent.Rows(i).Cells(j).Value
+                        prodArray(itemCode.type, arrayCnt) = dgvEvent.Rows(i).Cells(j).Value
                     ElseIf j = 7 Then
-                        prodArray(9, arrayCnt) = dgvEvent.Rows(i).Cells(j).Value
+                        prodArray(itemCode.prodCode, arrayCnt) = dgvEvent.Rows(i).Cells(j).Value
                     Else
                         prodArray(j - 2, arrayCnt) = dgvEvent.Rows(i).Cells(j).Value
                         If j = 4 Then
@@ -351,7 +351,7 @@ Partial Public Class mainForm
     Private Function comCodeCompare() As Boolean
         Dim compareCode As String = Nothing
         ' Cleared first so a failed check never leaves the previous scan's product code behind.
-        setInfo(11) = Nothing
+        setInfo(setInfoList.prodCode) = Nothing
 
         DBCmd = "SELECT ProdCode FROM " & applyClistDB & " WHERE Barcode = '" & MySqlHelper.EscapeString(playCode) & "'"
         If DBQueryReader(DBCmd) Then
@@ -369,7 +369,7 @@ Partial Public Class mainForm
                 End If
             Next
             If compareCode <> Nothing Then
-                setInfo(11) = compareCode
+                setInfo(setInfoList.prodCode) = compareCode
                 Return False
             Else
                 Call errorOut("등록오류")
@@ -404,18 +404,18 @@ Partial Public Class mainForm
                 ' When setInfo(0), (1) and (2) are all not "NULL", the counts come from setInfo(4)
                 ' and (5). Otherwise the first of the three that is not "NULL" decides, and the
                 ' other count is "0".
-                If setInfo(0) <> "NULL" And setInfo(1) <> "NULL" And setInfo(2) <> "NULL" Then
-                    setFace = setInfo(4)
-                    setEye = setInfo(5)
+                If setInfo(setInfoList.topSerial) <> "NULL" And setInfo(setInfoList.midSerial) <> "NULL" And setInfo(setInfoList.botSerial) <> "NULL" Then
+                    setFace = setInfo(setInfoList.midshot)
+                    setEye = setInfo(setInfoList.botshot)
                 Else
-                    If setInfo(0) <> "NULL" Then
-                        setFace = setInfo(3)
+                    If setInfo(setInfoList.topSerial) <> "NULL" Then
+                        setFace = setInfo(setInfoList.topshot)
                         setEye = "0"
-                    ElseIf setInfo(1) <> "NULL" Then
+                    ElseIf setInfo(setInfoList.midSerial) <> "NULL" Then
                         setFace = "0"
-                        setEye = setInfo(4)
-                    ElseIf setInfo(2) <> "NULL" Then
-                        setFace = setInfo(5)
+                        setEye = setInfo(setInfoList.midshot)
+                    ElseIf setInfo(setInfoList.botSerial) <> "NULL" Then
+                        setFace = setInfo(setInfoList.botshot)
                         setEye = "0"
                     Else
                         setFace = "0"
@@ -496,7 +496,7 @@ Partial Public Class mainForm
             End If
 
             For i = 0 To ScanArray.GetLength(1) - 1
-                If CDbl(ScanArray(2, i)) = mainVal And CDbl(ScanArray(3, i)) = subVal Then
+                If CDbl(ScanArray(scanList.faceshot, i)) = mainVal And CDbl(ScanArray(scanList.eyeshot, i)) = subVal Then
                     runShot = runShotFunc(i, runShot)
 
                     shotOver = True

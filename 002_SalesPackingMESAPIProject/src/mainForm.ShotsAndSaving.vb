@@ -14,17 +14,17 @@ Partial Public Class mainForm
         ReDim scanCode(0)
         ' The index read for each value depends on which of setInfo(0) to setInfo(2) are set, e.g.
         ' face comes from setInfo(4) here but from setInfo(3) below.
-        If setInfo(0) <> "NULL" And setInfo(1) <> "NULL" And setInfo(2) <> "NULL" Then ' 면 = 눈 (정면 / 평면)
-            setFace = setInfo(4)
-            setEye = setInfo(5)
-        ElseIf setInfo(0) <> "NULL" Then    '면 > 눈
-            setFace = setInfo(3)
+        If setInfo(setInfoList.topSerial) <> "NULL" And setInfo(setInfoList.midSerial) <> "NULL" And setInfo(setInfoList.botSerial) <> "NULL" Then ' 면 = 눈 (정면 / 평면)
+            setFace = setInfo(setInfoList.midshot)
+            setEye = setInfo(setInfoList.botshot)
+        ElseIf setInfo(setInfoList.topSerial) <> "NULL" Then    '면 > 눈
+            setFace = setInfo(setInfoList.topshot)
             setEye = 0
-        ElseIf setInfo(1) <> "NULL" Then    '눈 > 면
+        ElseIf setInfo(setInfoList.midSerial) <> "NULL" Then    '눈 > 면
             setFace = 0
-            setEye = setInfo(4)
-        ElseIf setInfo(2) <> "NULL" Then    '눈 or 면 상관없이 무관
-            setFace = setInfo(5)
+            setEye = setInfo(setInfoList.midshot)
+        ElseIf setInfo(setInfoList.botSerial) <> "NULL" Then    '눈 or 면 상관없이 무관
+            setFace = setInfo(setInfoList.botshot)
             setEye = 0
         Else        'Shot Face, Shot Eye, QC 모두 무시 ( 검색 코드에서 조건 제외 )
             ' Zero is still compared, so only rows holding 0 in both shot columns match.
@@ -108,7 +108,7 @@ Partial Public Class mainForm
         End Select
 
         ' ScanArray is indexed (field, row): the shots of row num are fields 2 and 3, as in runShotFunc.
-        If ScanArray(2, num) = o And ScanArray(3, num) = s Then
+        If ScanArray(scanList.faceshot, num) = o And ScanArray(scanList.eyeshot, num) = s Then
             runcount = runShotFunc(num, runcount)
         End If
         Return runcount
@@ -121,9 +121,9 @@ Partial Public Class mainForm
     Private Function runShotFunc(ByVal num As Short, ByVal runcount As Integer) As Integer
         If runcount = 0 Then
             ReDim scanCode(runcount)
-            setInfo(11) = ScanArray(1, num)
+            setInfo(setInfoList.prodCode) = ScanArray(scanList.prodcode, num)
         Else
-            If setInfo(11) <> ScanArray(1, num) Then
+            If setInfo(setInfoList.prodCode) <> ScanArray(scanList.prodcode, num) Then
                 errorOut("정보오류")
                 errorGen("등록되어 있는 ProdCode가 서로 맞지 않습니다.")
                 Return -1
@@ -131,7 +131,7 @@ Partial Public Class mainForm
                 ReDim Preserve scanCode(runcount)
             End If
         End If
-        scanCode(runcount) = ScanArray(0, num)
+        scanCode(runcount) = ScanArray(scanList.itemcode, num)
         Return runcount + 1
     End Function
 
@@ -219,7 +219,7 @@ Partial Public Class mainForm
         ' entry 4.
         If rdbMode2.Checked Then
             autoCount -= 1
-            saveConfig(4)
+            saveConfig(saveList.lastCount)
             txbPacking.Text = autoCount
         End If
         Return True
