@@ -1,5 +1,5 @@
-' MES login (J2), MES slips through the API (J5) and from the MES database (J6), and the report of a
-' packed MES slip (J9 with the API on).
+' MES login, MES slips through the API and from the MES database, and the report of a
+' packed MES slip with the API on.
 Public Class MesTests
     Inherits StationTest
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' The options page: manager login (J3), settings saved and read back (J15) and packing events (J16).
+' The options page: manager login, settings saved and read back and packing events.
 Public Class OptionsTests
     Inherits StationTest
 

@@ -1,4 +1,4 @@
-' Packing from the packing-event list (J10), the mode-2 count limit (J12) and the mode-2 QR flow (J11).
+' Packing from the packing-event list, the mode-2 count limit and the mode-2 QR flow.
 Public Class PackingListTests
     Inherits StationTest
 

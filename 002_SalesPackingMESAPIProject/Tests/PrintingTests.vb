@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' Label printer settings (J18) and label printing after a save (J19), through the CUPS queues.
+' Label printer settings and label printing after a save, through the CUPS queues.
 Public Class PrintingTests
     Inherits StationTest
 

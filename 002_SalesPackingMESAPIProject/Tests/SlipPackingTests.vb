@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Packing an ERP slip from the order table (J4, J7, J8, J9, J20).
+' Packing an ERP slip from the order table.
 Public Class SlipPackingTests
     Inherits StationTest
 

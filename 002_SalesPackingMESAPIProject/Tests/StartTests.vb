@@ -1,4 +1,4 @@
-' Starting the program (J1).
+' Starting the program.
 Public Class StartTests
     Inherits StationTest
 

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Counts (J17), reset, Enter, barcode auto-submit and exit (J21).
+' Counts, reset, Enter, barcode auto-submit and exit.
 Public Class StationControlTests
     Inherits StationTest
 

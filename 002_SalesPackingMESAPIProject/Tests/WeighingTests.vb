@@ -1,7 +1,7 @@
 Imports System.IO
 
-' Weighing a box on the scale stand-in in its three modes (J14), the range dialog, the weighing process
-' (J13) and the COM port settings (J15).
+' Weighing a box on the scale stand-in in its three modes, the range dialog, the weighing process
+' and the COM port settings.
 Public Class WeighingTests
     Inherits StationTest
 

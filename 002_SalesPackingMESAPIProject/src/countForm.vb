@@ -2,10 +2,6 @@
 Partial Public Class countForm
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Holds components the designer creates that are not controls, so they can be disposed
-    ''' together with the form.
-    ''' </summary>
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents lbbox8 As Label
@@ -31,10 +27,6 @@ Partial Public Class countForm
     Friend WithEvents txbkeyringSally As TextBox
     Friend WithEvents lbkeyringSally As Label
 
-    ''' <summary>
-    ''' Private and not a control, so only this class can read or set it, and no event wiring
-    ''' applies to it.
-    ''' </summary>
     Private formName As String
 
 End Class

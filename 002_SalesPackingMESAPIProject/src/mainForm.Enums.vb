@@ -74,10 +74,6 @@ Partial Public Class mainForm
         refer
     End Enum
 
-    ''' <summary>
-    ''' This enum is Public, so its values 0 to 10 can be relied on outside this class, and the same
-    ''' ordering rule applies.
-    ''' </summary>
     Public Enum itemCode
         code
         name

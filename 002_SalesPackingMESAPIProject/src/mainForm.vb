@@ -27,9 +27,6 @@ Partial Public Class mainForm
     Public invoiceCode As String
 
 
-    ''' <summary>
-    ''' A Const is fixed at compile time and cannot be reassigned at run time.
-    ''' </summary>
     Private Const saveCountName As String = "PackingCount"
 
     Private Const saveLogNameOrder As String = "LogDataOrder"
@@ -41,10 +38,6 @@ Partial Public Class mainForm
     Private DBCmd As String
 
 
-    ''' <summary>
-    ''' These limits are typed Short, so any arithmetic mixing them with Integer values widens to
-    ''' Integer.
-    ''' </summary>
     Private Const prodCodeLength As Short = 12
     Private Const comCodeLength As Short = 8
     Private Const stateLength As Short = 14
@@ -54,10 +47,6 @@ Partial Public Class mainForm
 
 #Region "scan MES packing"
 
-    ''' <summary>
-    ''' For a two-dimensional array, ReDim Preserve may change only the last dimension; changing the
-    ''' first one needs a fresh ReDim, which discards the contents.
-    ''' </summary>
     Public prodArray(,) As String
     Private apiArray(,) As String
     Private ScanArray(,) As String
@@ -77,15 +66,8 @@ Partial Public Class mainForm
 
     Private Const locplus As Short = 10
 
-    ''' <summary>
-    ''' This two-dimensional array follows the same ReDim Preserve rule: only the last dimension can
-    ''' grow while keeping data.
-    ''' </summary>
     Dim eventArray(,) As String
 
-    ''' <summary>
-    ''' An Integer field starts at 0, so this reads as zero until it is first set.
-    ''' </summary>
     Dim autoUse As Integer
 
 #End Region
@@ -108,10 +90,6 @@ Partial Public Class mainForm
 
     Private TDUseCompare As Boolean
 
-    ''' <summary>
-    ''' An unassigned Date holds Date.MinValue rather than Nothing, so comparisons against it
-    ''' succeed without error and give misleading results.
-    ''' </summary>
     Dim mesDate As Date
 
 #End Region
@@ -119,17 +97,9 @@ Partial Public Class mainForm
 #End Region
 
 #Region "weight int and switch"
-    ''' <summary>
-    ''' These are Integer values. Under VB's default overflow checking, a sum past Integer.MaxValue
-    ''' (2,147,483,647) throws OverflowException instead of wrapping.
-    ''' </summary>
     Public weightSum As Integer
     Public weightResult As Integer
 
-    ''' <summary>
-    ''' InputCnt is Long but InputCntVal is Integer, so converting the first into the second with
-    ''' CInt throws OverflowException once InputCnt passes 2,147,483,647.
-    ''' </summary>
     Public InputCnt As Long
 
 #End Region
@@ -157,18 +127,9 @@ Partial Public Class mainForm
 #End Region
 
 #Region "WorkTimeInfo"
-    ''' <summary>
-    ''' An unset TimeSpan equals TimeSpan.Zero. A duration computed before StartTime is assigned is
-    ''' therefore measured from zero.
-    ''' </summary>
     Dim StartTime As TimeSpan
     Dim EndTime As TimeSpan
 
-    ''' <summary>
-    ''' TimeSpan division by an integer count is not an operator on .NET Framework, so an average
-    ''' has to be built from Ticks or another numeric property, and a zero count must be caught
-    ''' before dividing.
-    ''' </summary>
     Dim UseTime As TimeSpan
     Dim AverTime As TimeSpan
 
@@ -176,10 +137,6 @@ Partial Public Class mainForm
 #End Region
 
 
-    ''' <summary>
-    ''' Like the other unsized arrays, this one is Nothing until allocated, and its Length cannot be
-    ''' read before then.
-    ''' </summary>
     Private SetIdCode() As Integer
 
 
