@@ -16,7 +16,7 @@ Public Class weightForm
     Private Delegate Sub serialDelegate()
     Dim updateDelegate As serialDelegate
     Dim weightResult As Integer                          '자동 저울 결과값 
-    Dim weightResult2 As Double = 0.0
+    Dim qwWeightResult As Double = 0.0
     Public zeroSet As Boolean = True
 
 
@@ -32,7 +32,7 @@ Public Class weightForm
     '=============================================
 
     Private weight(2) As Object
-    Private weight2(1) As String
+    Private qwReadings(1) As String
     Private Sub weightForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The flow always starts with the empty-scale check in ZeroTimer. Measuring begins only
         ' after that check passes.
@@ -85,13 +85,13 @@ Public Class weightForm
             If mainForm.rdbWeightQW.Checked = True Then
                 ' Readings of 5 g or less are treated as an empty scale and never enter the
                 ' buffer.
-                If weightResult2 > 5 Then
-                    lbNowWeight.Text = Math.Round(weightResult2, 0).ToString()
+                If qwWeightResult > 5 Then
+                    lbNowWeight.Text = Math.Round(qwWeightResult, 0).ToString()
                     lbWeight.BackColor = Color.Yellow
-                    lbWeight.Text = "측정중 (" + Math.Round(weightResult2, 0).ToString() + "g)"
+                    lbWeight.Text = "측정중 (" + Math.Round(qwWeightResult, 0).ToString() + "g)"
 
                     ' 무게 버퍼 사용 및 안정성 확인 로직
-                    AddToWeightBuffer(weightResult2)
+                    AddToWeightBuffer(qwWeightResult)
 
                     ' Three readings above 5 g must lie within 5 g of each other. For example,
                     ' 1000, 1003 and 1004 have a spread of 4, so they are stable, and their
@@ -222,12 +222,12 @@ Public Class weightForm
                 End If
             Else
                 If mainForm.rdbWeightQW.Checked = True Then
-                    lbNowWeight.Text = Math.Round(weightResult2, 0).ToString()
+                    lbNowWeight.Text = Math.Round(qwWeightResult, 0).ToString()
                     If zeroSet = False Then
                         ' Static keeps lastWeight between ticks for this form. It starts at 0, so
                         ' on the first pass any reading of 5 g or more restarts measuring at once.
                         Static lastWeight As Double = 0
-                        If Math.Abs(weightResult2 - lastWeight) >= 5 Then
+                        If Math.Abs(qwWeightResult - lastWeight) >= 5 Then
                             ' 측정값이 크게 변한 경우 (물건을 내려놓았다고 판단)
                             statusTimer.Enabled = True
                             playTimer.Enabled = True
@@ -243,8 +243,8 @@ Public Class weightForm
                             lbWeight.BackColor = Color.Orange
                             ZeroTimer.Enabled = True
                         End If
-                        lastWeight = weightResult2
-                    ElseIf weightResult2 <= 0 Then
+                        lastWeight = qwWeightResult
+                    ElseIf qwWeightResult <= 0 Then
                         statusTimer.Enabled = True
                         playTimer.Enabled = True
                         ZeroTimer.Enabled = False
@@ -301,18 +301,18 @@ Public Class weightForm
         Loop
     End Sub
 
-    Private Function MeasureScale2(timeout As Integer) As String
-        Return "US,GS,   " & (weightResult2 * 1000).ToString("F0") & " g"
+    Private Function qwMeasureScale(timeout As Integer) As String
+        Return "US,GS,   " & (qwWeightResult * 1000).ToString("F0") & " g"
     End Function
     Private Function AutoMeasureScale() As Boolean
         Try
             If mainForm.rdbWeightQW.Checked = True Then
                 Dim weight1 As Double, weight2 As Double
                 For i As Integer = 0 To 1
-                    Me.weight2(i) = MeasureScale2(200)
+                    Me.qwReadings(i) = qwMeasureScale(200)
                 Next
-                weight1 = ParseWeightData(Me.weight2(0))
-                weight2 = ParseWeightData(Me.weight2(1))
+                weight1 = ParseWeightData(Me.qwReadings(0))
+                weight2 = ParseWeightData(Me.qwReadings(1))
                 If Math.Abs(weight1 - weight2) < 10 Then
                     Return True ' 오차가 10g 미만이면 True 반환
                 Else
@@ -399,7 +399,7 @@ Public Class weightForm
             Dim maxWeight As Double = 0.0
 
             ' The largest weight in the burst wins. Lines that don't parse count as 0, so a burst
-            ' with no readable weight leaves weightResult2 at 0.
+            ' with no readable weight leaves qwWeightResult at 0.
             For Each line As String In lines
                 Dim checkWeight As Double = ParseWeightData(line)
                 If checkWeight > maxWeight Then
@@ -407,11 +407,11 @@ Public Class weightForm
                 End If
             Next
 
-            weightResult2 = maxWeight
+            qwWeightResult = maxWeight
 
             ' zeroSet follows the latest reading: exactly 0 means an empty scale. It is written
             ' here and read by the timer ticks.
-            If weightResult2 = 0 Then
+            If qwWeightResult = 0 Then
                 zeroSet = True
             Else
                 zeroSet = False
