@@ -120,18 +120,18 @@ Partial Public Class mainForm
             If packingCountset(prodArray(itemCode.type, c), prodArray(itemCode.prodCode, c), prodArray(itemCode.count, c), prodArray(itemCode.serialNum, c)) Then Return True
         Next
 
-        prodInCount(0) += 1
+        prodInCount(prodDB.packingCount) += 1
         Return False
     End Function
 
     Private Sub clearNowCount()
         For p = 0 To prodDB_max_index
-            prodInCount(p) = "0"
+            prodInCount(p) = 0
             prodInSerial(p) = Nothing
         Next
 
         For c = 0 To comDB_max_index
-            comInCount(c) = "0"
+            comInCount(c) = 0
         Next
     End Sub
 

@@ -292,10 +292,10 @@ Partial Public Class mainForm
     Private Function serialSearch() As Boolean
         ' Models 1, 2 and 4 take the product path. Every other model is stored as a single part in
         ' slot 0.
-        If modelNum = 1 Or modelNum = 2 Or modelNum = 4 Then '제품
+        If modelNum = modelList.PRO Or modelNum = modelList.LUX Or modelNum = modelList.ALPHA Then '제품
             ' Only typeNum 0 reads the face and eye serials from the product record. Other types
             ' set just the scanned slot, which setInfoOut shows as face, eye or body.
-            If typeNum = 0 Then 'po 코드
+            If typeNum = typeList.prodset_V1 Then 'po 코드
                 DBCmd = "SELECT FaceCart_SN,EyeCart_SN FROM " & mySQLAddress.applyProdDB & " WHERE Product_SN = '" & MySqlClient.MySqlHelper.EscapeString(If(playCode, "")) & "'"
 
                 If DBQueryReader(DBCmd) <> 0 Then
@@ -314,11 +314,11 @@ Partial Public Class mainForm
                     errorGen("제품의 정보 입력 데이터가 존재하지 않습니다. 정보입력을 진행하여 주십시오.")
                     Return False
                 End If
-            ElseIf typeNum = 1 Then 'face
+            ElseIf typeNum = typeList.prodface_V2 Then 'face
                 setInfo(setInfoList.topSerial) = playCode
                 setInfo(setInfoList.midSerial) = "NULL"
                 setInfo(setInfoList.botSerial) = "NULL"
-            ElseIf typeNum = 2 Then 'eye
+            ElseIf typeNum = typeList.prodeye Then 'eye
                 setInfo(setInfoList.topSerial) = "NULL"
                 setInfo(setInfoList.midSerial) = playCode
                 setInfo(setInfoList.botSerial) = "NULL"

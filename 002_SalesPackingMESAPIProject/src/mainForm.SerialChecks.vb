@@ -24,13 +24,13 @@ Partial Public Class mainForm
                     TDUseCompare = True
                     Select Case typeNum
                         Case 0
-                            originVal = prodPackCommand(1)
+                            originVal = prodPackCommand(prodDB.proset)
                         Case 1
-                            originVal = prodPackCommand(3)
+                            originVal = prodPackCommand(prodDB.proface)
                         Case 2
-                            originVal = prodPackCommand(5)
+                            originVal = prodPackCommand(prodDB.proeye)
                         Case 3
-                            originVal = prodPackCommand(7)
+                            originVal = prodPackCommand(prodDB.probody)
                         Case Else
                             Call errorOut("등록오류")
                             Call errorGen("존재하지 않는 타입 번호입니다.")
@@ -40,13 +40,13 @@ Partial Public Class mainForm
                     TDUseCompare = True
                     Select Case typeNum
                         Case 0
-                            originVal = prodPackCommand(2)
+                            originVal = prodPackCommand(prodDB.luxset)
                         Case 1
-                            originVal = prodPackCommand(4)
+                            originVal = prodPackCommand(prodDB.luxface)
                         Case 2
-                            originVal = prodPackCommand(6)
+                            originVal = prodPackCommand(prodDB.luxeye)
                         Case 3
-                            originVal = prodPackCommand(8)
+                            originVal = prodPackCommand(prodDB.luxbody)
                         Case Else
                             Call errorOut("등록오류")
                             Call errorGen("존재하지 않는 타입 번호입니다.")
@@ -57,9 +57,9 @@ Partial Public Class mainForm
                     TDUseCompare = True
                     Select Case typeNum
                         Case 0
-                            originVal = prodPackCommand(9)
+                            originVal = prodPackCommand(prodDB.maximum)
                         Case 1
-                            originVal = prodPackCommand(9)
+                            originVal = prodPackCommand(prodDB.maximum)
                         Case Else
                             Call errorOut("등록오류")
                             Call errorGen("존재하지 않는 타입 번호입니다.")
@@ -69,13 +69,13 @@ Partial Public Class mainForm
                     TDUseCompare = True
                     Select Case typeNum
                         Case 0
-                            originVal = prodPackCommand(10)
+                            originVal = prodPackCommand(prodDB.alphaSet)
                         Case 1
-                            originVal = prodPackCommand(11)
+                            originVal = prodPackCommand(prodDB.alphaFace)
                         Case 2
-                            originVal = prodPackCommand(12)
+                            originVal = prodPackCommand(prodDB.alphaEye)
                         Case 3
-                            originVal = prodPackCommand(13)
+                            originVal = prodPackCommand(prodDB.alphaBody)
                         Case Else
                             Call errorOut("등록오류")
                             Call errorGen("존재하지 않는 타입 번호입니다.")
@@ -87,7 +87,7 @@ Partial Public Class mainForm
                     TDUseCompare = False
                     Select Case typeNum
                         Case 0
-                            originVal = prodPackCommand(14)
+                            originVal = prodPackCommand(prodDB.alto)
                         Case Else
                             Call errorOut("등록오류")
                             Call errorGen("존재하지 않는 타입 번호입니다.")
@@ -97,9 +97,9 @@ Partial Public Class mainForm
                     TDUseCompare = True
                     Select Case typeNum
                         Case 0
-                            originVal = prodPackCommand(15)
+                            originVal = prodPackCommand(prodDB.effect)
                         Case 3
-                            originVal = prodPackCommand(16)
+                            originVal = prodPackCommand(prodDB.effectV3)
                         Case Else
                             Call errorOut("등록오류")
                             Call errorGen("존재하지 않는 타입 번호입니다.")
@@ -109,7 +109,7 @@ Partial Public Class mainForm
                     TDUseCompare = True
                     Select Case typeNum
                         Case 0
-                            originVal = prodPackCommand(17)
+                            originVal = prodPackCommand(prodDB.maximumAlpha)
                         Case Else
                             Call errorOut("등록오류")
                             Call errorGen("존재하지 않는 타입 번호입니다.")
