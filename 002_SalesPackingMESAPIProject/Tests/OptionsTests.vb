@@ -97,7 +97,7 @@ Public Class OptionsTests
         Click(MainWindow.btnEventDel)
         Assert.That(Db.Scalar("SELECT COUNT(*) FROM telranorTesterDB.telranorPackEvent"), [Is].EqualTo(2))
         MainWindow.dgvEvent.CurrentCell = MainWindow.dgvEvent.Rows(1).Cells(1)
-        Click(MainWindow.pnMassTime)
+        Click(MainWindow.btnEvRowDel)
         Assert.That(Db.Scalar("SELECT ItemCode FROM telranorTesterDB.telranorPackEvent"), [Is].EqualTo(FaceCartridge))
         AnswerManagerLogin({ManagerId, "wrong"})
         Click(MainWindow.btnEvAllDel)

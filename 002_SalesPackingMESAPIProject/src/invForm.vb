@@ -48,7 +48,7 @@ Public Class invForm
         End If
     End Sub
 
-    Private Sub txbProdSN_TextChanged(sender As Object, e As EventArgs) Handles txbInv.TextChanged
+    Private Sub txbInv_TextChanged(sender As Object, e As EventArgs) Handles txbInv.TextChanged
         ' formLoad clears the text, which raises this event once; that first call only arms the
         ' handler.
         If startBol Then
@@ -57,7 +57,7 @@ Public Class invForm
                 Dim tempStr As String = txbInv.Text
                 ' A new scan starting while old text remains keeps only its last character, e.g.
                 ' "1234567X" becomes "X".
-                If Len(tempStr) >= 1 + 1 Then
+                If Len(tempStr) > 1 Then
                     tempStr = Mid(tempStr, Len(tempStr), 1)
 
                     txbInv.Clear()

@@ -41,15 +41,15 @@ Public Class loginForm
 
 
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
-        Dim sLoginID As String
+        Dim loginResponse As String
 
         If txbUserid.Text.Replace(" ", "") = "" Then
-            MsgBox("아이디를 입력하여 주십시오.", 48)
+            MsgBox("아이디를 입력하여 주십시오.", MsgBoxStyle.Exclamation)
             txbUserid.Focus()
             Exit Sub
 
         ElseIf txbUserpw.Text.Replace(" ", "") = "" Then
-            MsgBox("비밀번호를 입력하여 주십시오.", 48)
+            MsgBox("비밀번호를 입력하여 주십시오.", MsgBoxStyle.Exclamation)
             txbUserpw.Focus()
             Exit Sub
         Else
@@ -58,17 +58,17 @@ Public Class loginForm
 
             If loginMode = True Then
                 Dim jsonData As String = New Newtonsoft.Json.Linq.JObject(New Newtonsoft.Json.Linq.JProperty(idAPI, useUserID), New Newtonsoft.Json.Linq.JProperty(pwAPI, uPW)).ToString(Newtonsoft.Json.Formatting.None)
-                sLoginID = apiRequest_Post(jsonData, apiLoginURL)
-                If sLoginID = "-1" Then
-                    MsgBox("아이디 혹은 비밀번호를 잘못 입력하였습니다.", 48)
+                loginResponse = apiRequest_Post(jsonData, apiLoginURL)
+                If loginResponse = "-1" Then
+                    MsgBox("아이디 혹은 비밀번호를 잘못 입력하였습니다.", MsgBoxStyle.Exclamation)
                     txbUserid.Focus()
                     Exit Sub
                 Else
                     Dim myJObject As Newtonsoft.Json.Linq.JObject
-                    myJObject = Newtonsoft.Json.Linq.JObject.Parse(sLoginID)
+                    myJObject = Newtonsoft.Json.Linq.JObject.Parse(loginResponse)
                     If myJObject.SelectToken("code").ToString = "SUCCESS" Then
-                        sLoginID = myJObject.SelectToken("data").ToString
-                        myJObject = Newtonsoft.Json.Linq.JObject.Parse(sLoginID)
+                        loginResponse = myJObject.SelectToken("data").ToString
+                        myJObject = Newtonsoft.Json.Linq.JObject.Parse(loginResponse)
                         userAccess = myJObject.SelectToken("accessToken").ToString
                         mainForm.ckbAPIuse.Checked = True
                         mainForm.lbMESid.Text = useUserID
@@ -77,7 +77,7 @@ Public Class loginForm
                         Me.DialogResult = DialogResult.OK
                         Me.Close()
                     Else
-                        MsgBox("로그인에 실패하였습니다. 입력된 정보를 확인하여 주십시오.", 16)
+                        MsgBox("로그인에 실패하였습니다. 입력된 정보를 확인하여 주십시오.", MsgBoxStyle.Critical)
                         txbUserid.Focus()
                         Exit Sub
                     End If
@@ -88,7 +88,7 @@ Public Class loginForm
                     Me.DialogResult = DialogResult.OK
                     Me.Close()
                 Else
-                    MsgBox("아이디 혹은 비밀번호를 잘못 입력하였습니다.", 48)
+                    MsgBox("아이디 혹은 비밀번호를 잘못 입력하였습니다.", MsgBoxStyle.Exclamation)
                     txbUserid.Focus()
                     Exit Sub
                 End If

@@ -289,7 +289,7 @@ Partial Class mainForm
         dfautoUse = New DataGridViewTextBoxColumn()
         dfLimit = New DataGridViewTextBoxColumn()
         btnEvAllDel = New Button()
-        pnMassTime = New Button()
+        btnEvRowDel = New Button()
         btnOpExit = New Button()
         gpbConfig = New GroupBox()
         ckbPrinter = New CheckBox()
@@ -3514,7 +3514,7 @@ Partial Class mainForm
         gbEvent.Controls.Add(btndgvReset)
         gbEvent.Controls.Add(dgvEvent)
         gbEvent.Controls.Add(btnEvAllDel)
-        gbEvent.Controls.Add(pnMassTime)
+        gbEvent.Controls.Add(btnEvRowDel)
         gbEvent.Font = New Font("굴림", 9.75F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
         gbEvent.Location = New Point(14, 39)
         gbEvent.Margin = New Padding(3, 4, 3, 4)
@@ -3629,16 +3629,16 @@ Partial Class mainForm
         btnEvAllDel.Text = "전체삭제"
         btnEvAllDel.UseVisualStyleBackColor = True
         ' 
-        ' pnMassTime
+        ' btnEvRowDel
         ' 
-        pnMassTime.Font = New Font("굴림", 14.25F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
-        pnMassTime.Location = New Point(11, 979)
-        pnMassTime.Margin = New Padding(3, 4, 3, 4)
-        pnMassTime.Name = "pnMassTime"
-        pnMassTime.Size = New Size(246, 105)
-        pnMassTime.TabIndex = 45
-        pnMassTime.Text = "행삭제"
-        pnMassTime.UseVisualStyleBackColor = True
+        btnEvRowDel.Font = New Font("굴림", 14.25F, FontStyle.Bold, GraphicsUnit.Point, CByte(129))
+        btnEvRowDel.Location = New Point(11, 979)
+        btnEvRowDel.Margin = New Padding(3, 4, 3, 4)
+        btnEvRowDel.Name = "btnEvRowDel"
+        btnEvRowDel.Size = New Size(246, 105)
+        btnEvRowDel.TabIndex = 45
+        btnEvRowDel.Text = "행삭제"
+        btnEvRowDel.UseVisualStyleBackColor = True
         ' 
         ' btnOpExit
         ' 

@@ -27,7 +27,7 @@ Partial Class mainForm
     Friend WithEvents pnEventDel2 As Panel
     Friend WithEvents txbEventDel As TextBox
     Friend WithEvents btnEvAllDel As Button
-    Friend WithEvents pnMassTime As Button
+    Friend WithEvents btnEvRowDel As Button
     Friend WithEvents gbEventReg As GroupBox
     Friend WithEvents btnReg As Button
     Friend WithEvents pnEventName1 As Panel

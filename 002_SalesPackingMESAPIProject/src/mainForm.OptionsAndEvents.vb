@@ -479,9 +479,9 @@ Partial Public Class mainForm
     End Function
 
     ''' <summary>
-    ''' Runs on a click of pnMassTime. Cell 0 of the selected row holds the NUMBER key.
+    ''' Cell 0 of the selected row holds the NUMBER key.
     ''' </summary>
-    Private Sub btnEvRowDel_Click(sender As Object, e As EventArgs) Handles pnMassTime.Click
+    Private Sub btnEvRowDel_Click(sender As Object, e As EventArgs) Handles btnEvRowDel.Click
         Dim sltRowIndex As Int32 = dgvEvent.SelectedCells(0).RowIndex
         ' The whole row is highlighted before the confirmation, so the user sees what will be
         ' deleted.

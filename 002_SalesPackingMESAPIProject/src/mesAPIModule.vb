@@ -63,7 +63,7 @@ Module mesAPIModule
                 End Using
             End Using
         Catch ex As Exception
-            MsgBox(ex.Message, 16)
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Return "-1"
         End Try
     End Function

@@ -197,7 +197,7 @@ Public Class weightForm
     End Function
     '-----------------------------------------------------------------
 
-    Private Sub Status_timer_Tick(sender As Object, e As EventArgs) Handles statusTimer.Tick
+    Private Sub statusTimer_Tick(sender As Object, e As EventArgs) Handles statusTimer.Tick
         ' The label alternates between two colours every 1000 ms while waiting for a weight.
         If switchMotion = True Then
             lbWeight.BackColor = Color.MediumSlateBlue
@@ -208,7 +208,7 @@ Public Class weightForm
         End If
     End Sub
 
-    Private Sub Zero_Timer_Tick(sender As Object, e As EventArgs) Handles ZeroTimer.Tick
+    Private Sub ZeroTimer_Tick(sender As Object, e As EventArgs) Handles ZeroTimer.Tick
         readWaitingData()
         Try
             If mainForm.rdbWeightAuto.Checked = True Then
@@ -348,7 +348,7 @@ Public Class weightForm
         End Try
     End Function
 
-    Private Sub Weight_Count_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub weightForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' Timers are stopped so no tick runs against mainForm after the form closes.
         ZeroTimer.Enabled = False
         statusTimer.Enabled = False
