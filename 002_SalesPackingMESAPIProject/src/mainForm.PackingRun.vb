@@ -86,15 +86,15 @@ Partial Public Class mainForm
             DBCmd = "SELECT COUNT(Order_Code) FROM " + mySQLAddress.applyOrderDB +
                     " WHERE Order_Code = '" + sqlEscape(playCode) + "' AND Packing_Code IS null"
 
-            Dim packedCt As Integer = Val(mySQLModule.DBQueryScalar(DBCmd))
+            Dim unpackedCt As Integer = Val(mySQLModule.DBQueryScalar(DBCmd))
 
             ' 0 unpacked rows means every row of the order already has a Packing_Code.
-            If packedCt = 0 Then
+            If unpackedCt = 0 Then
                 errorOut("등록오류")
                 errorGen("이미 포장 완료 처리된 제품입니다.")
                 Return True
             Else
-                If packedCt = stateCt Then
+                If unpackedCt = stateCt Then
                     Return False
                 Else
                     errorOut("등록오류")

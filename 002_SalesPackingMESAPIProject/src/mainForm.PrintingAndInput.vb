@@ -188,9 +188,7 @@ Partial Public Class mainForm
                 If txbtxtValue.Text.Replace(" ", "") <> "" Then
                     Dim m_document As New bpac.Document
                     m_document.Open(txblabelAd.Text)
-                    Dim tc As Boolean = m_document.SetPrinter(txbPrintName.Text, True)
-
-                    If tc = False Then
+                    If m_document.SetPrinter(txbPrintName.Text, True) = False Then
                         m_document.Close()
                         errorOut("인쇄오류")
                         errorGen("프린터가 인쇄할 준비를 하지 못했습니다.")
